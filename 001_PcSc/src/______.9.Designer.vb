@@ -1,0 +1,194 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class 程序监控窗口
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。  
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.框架1 = New System.Windows.Forms.GroupBox()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.打开按钮 = New System.Windows.Forms.Button()
+        Me.TextBox1 = New System.Windows.Forms.TextBox()
+        Me.删除按钮 = New System.Windows.Forms.Button()
+        Me.添加按钮 = New System.Windows.Forms.Button()
+        Me.列表框 = New System.Windows.Forms.ListBox()
+        Me.复选框1 = New System.Windows.Forms.CheckBox()
+        Me.取消按钮 = New System.Windows.Forms.Button()
+        Me.确定按钮 = New System.Windows.Forms.Button()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.框架1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        '框架1
+        '
+        Me.框架1.Controls.Add(Me.Panel1)
+        Me.框架1.Controls.Add(Me.复选框1)
+        Me.框架1.Location = New System.Drawing.Point(9, 5)
+        Me.框架1.Name = "框架1"
+        Me.框架1.Size = New System.Drawing.Size(226, 317)
+        Me.框架1.TabIndex = 0
+        Me.框架1.TabStop = False
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.打开按钮)
+        Me.Panel1.Controls.Add(Me.TextBox1)
+        Me.Panel1.Controls.Add(Me.删除按钮)
+        Me.Panel1.Controls.Add(Me.添加按钮)
+        Me.Panel1.Controls.Add(Me.列表框)
+        Me.Panel1.Location = New System.Drawing.Point(6, 38)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(215, 273)
+        Me.Panel1.TabIndex = 2
+        '
+        '打开按钮
+        '
+        Me.打开按钮.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.打开按钮.Location = New System.Drawing.Point(166, 209)
+        Me.打开按钮.Name = "打开按钮"
+        Me.打开按钮.Size = New System.Drawing.Size(44, 23)
+        Me.打开按钮.TabIndex = 2
+        Me.打开按钮.Tag = "2"
+        Me.打开按钮.Text = "..."
+        Me.打开按钮.UseVisualStyleBackColor = True
+        '
+        'TextBox1
+        '
+        Me.TextBox1.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.TextBox1.Location = New System.Drawing.Point(4, 210)
+        Me.TextBox1.Name = "TextBox1"
+        Me.TextBox1.Size = New System.Drawing.Size(156, 23)
+        Me.TextBox1.TabIndex = 4
+        '
+        '删除按钮
+        '
+        Me.删除按钮.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.删除按钮.Enabled = False
+        Me.删除按钮.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.删除按钮.Location = New System.Drawing.Point(126, 240)
+        Me.删除按钮.Name = "删除按钮"
+        Me.删除按钮.Size = New System.Drawing.Size(84, 28)
+        Me.删除按钮.TabIndex = 4
+        Me.删除按钮.Tag = "4"
+        Me.删除按钮.Text = "删除"
+        Me.删除按钮.UseVisualStyleBackColor = True
+        '
+        '添加按钮
+        '
+        Me.添加按钮.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.添加按钮.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.添加按钮.Location = New System.Drawing.Point(4, 240)
+        Me.添加按钮.Name = "添加按钮"
+        Me.添加按钮.Size = New System.Drawing.Size(84, 28)
+        Me.添加按钮.TabIndex = 3
+        Me.添加按钮.Tag = "3"
+        Me.添加按钮.Text = "添加"
+        Me.添加按钮.UseVisualStyleBackColor = True
+        '
+        '列表框
+        '
+        Me.列表框.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.列表框.FormattingEnabled = True
+        Me.列表框.HorizontalScrollbar = True
+        Me.列表框.ItemHeight = 17
+        Me.列表框.Location = New System.Drawing.Point(4, 7)
+        Me.列表框.Name = "列表框"
+        Me.列表框.Size = New System.Drawing.Size(206, 191)
+        Me.列表框.TabIndex = 0
+        '
+        '复选框1
+        '
+        Me.复选框1.AutoSize = True
+        Me.复选框1.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.复选框1.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.复选框1.Location = New System.Drawing.Point(12, 14)
+        Me.复选框1.Name = "复选框1"
+        Me.复选框1.Size = New System.Drawing.Size(207, 21)
+        Me.复选框1.TabIndex = 0
+        Me.复选框1.Text = "启用程序屏蔽功能"
+        Me.复选框1.UseVisualStyleBackColor = True
+        '
+        '取消按钮
+        '
+        Me.取消按钮.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.取消按钮.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.取消按钮.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.取消按钮.Location = New System.Drawing.Point(245, 53)
+        Me.取消按钮.Name = "取消按钮"
+        Me.取消按钮.Size = New System.Drawing.Size(70, 30)
+        Me.取消按钮.TabIndex = 1
+        Me.取消按钮.Tag = "1"
+        Me.取消按钮.Text = "取消"
+        Me.取消按钮.UseVisualStyleBackColor = True
+        '
+        '确定按钮
+        '
+        Me.确定按钮.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.确定按钮.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.确定按钮.Location = New System.Drawing.Point(245, 12)
+        Me.确定按钮.Name = "确定按钮"
+        Me.确定按钮.Size = New System.Drawing.Size(70, 30)
+        Me.确定按钮.TabIndex = 0
+        Me.确定按钮.Tag = "0"
+        Me.确定按钮.Text = "确定"
+        Me.确定按钮.UseVisualStyleBackColor = True
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FilterIndex = 3
+        '
+        '程序监控窗口
+        '
+        Me.AcceptButton = Me.确定按钮
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.取消按钮
+        Me.ClientSize = New System.Drawing.Size(328, 333)
+        Me.Controls.Add(Me.框架1)
+        Me.Controls.Add(Me.取消按钮)
+        Me.Controls.Add(Me.确定按钮)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "程序监控窗口"
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "添加程序名称-支持绝对路径"
+        Me.框架1.ResumeLayout(False)
+        Me.框架1.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents 框架1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents 打开按钮 As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents 删除按钮 As System.Windows.Forms.Button
+    Friend WithEvents 添加按钮 As System.Windows.Forms.Button
+    Friend WithEvents 列表框 As System.Windows.Forms.ListBox
+    Friend WithEvents 复选框1 As System.Windows.Forms.CheckBox
+    Friend WithEvents 取消按钮 As System.Windows.Forms.Button
+    Friend WithEvents 确定按钮 As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+End Class
