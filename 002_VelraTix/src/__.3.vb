@@ -181,11 +181,11 @@ Public Class 文件
                 fsc.RemoveAccessRule(fsa)
             Next
             Dim filesystemrights As FileSystemRights
-            ' Only the exact strings "只读" and "完全访问" map to rights.
+            ' Only the exact strings "只读" (or "1") and "完全访问" (or "0") map to rights.
             Select Case wjqx
-                Case "只读"
+                Case "只读", "1"
                     filesystemrights = FileSystemRights.ReadAttributes
-                Case "完全访问"
+                Case "完全访问", "0"
                     filesystemrights = FileSystemRights.FullControl
             End Select
             Dim rule As New FileSystemAccessRule("Everyone", filesystemrights, AccessControlType.Allow)

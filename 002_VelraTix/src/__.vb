@@ -8,7 +8,7 @@ Public Class 密法
     Public Shared Function 加密(ByVal SourceStr As String, ByVal myKey As String) As String
         Try
             Dim rRnd As New Random
-            Dim mStr As Integer = rRnd.Next(1, 36)
+            Dim mStr As Integer = rRnd.Next(1, 19)
             Dim aString As String = Mid("$hkl$%f| vA   w[) ", mStr, 1)
             Dim top As String = ""
             For i As Integer = 1 To SourceStr.Length + 1
