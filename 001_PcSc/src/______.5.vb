@@ -9,7 +9,7 @@ Public Class 文件监视窗口
 		复选框1.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.沉鱼落雁, "", 配置文件路径))
 		复选框2.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.松赞干布, "", 配置文件路径))
 		复选框4.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.一意孤行, "", 配置文件路径))
-		' This is the same enable rule as 复选框_CheckedChanged Tag 1, so keep the two in step.
+		' This is the same enable rule as 复选框_CheckedChanged TabIndex 1, so keep the two in step.
 		If 复选框2.Checked = False Then
 			Panel1.Enabled = False
 			过滤按钮.Enabled = False
@@ -58,13 +58,13 @@ Public Class 文件监视窗口
 
 #Region "控件事件"
 	''' <summary>
-	''' Branches on the control's Tag. Tag 1 ties the monitoring panel and filter button to 复选框2,
-	''' and Tag 2 sets every list item to 复选框3's state, including the refresh command item at the
+	''' Branches on the control's TabIndex. TabIndex 1 ties the monitoring panel and filter button to 复选框2,
+	''' and TabIndex 2 sets every list item to 复选框3's state, including the refresh command item at the
 	''' end.
 	''' </summary>
 	Private Sub 复选框_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 复选框2.CheckedChanged, 复选框3.CheckedChanged
 		Dim i As Integer
-		Select Case sender.Tag()
+		Select Case sender.TabIndex
 			Case 0
 			Case 1
 				If 复选框2.Checked = False Then
@@ -91,12 +91,12 @@ Public Class 文件监视窗口
 
 
 	''' <summary>
-	''' Tag selects the action: 0 saves and closes, 1 closes without saving, 2 browses for a folder,
+	''' TabIndex selects the action: 0 saves and closes, 1 closes without saving, 2 browses for a folder,
 	''' 3 opens the path filter window.
 	''' </summary>
 	Private Sub 按钮_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 取消按钮.Click, 浏览按钮.Click, 确定按钮.Click, 过滤按钮.Click
 		Dim i As Integer
-		Select Case sender.Tag()
+		Select Case sender.TabIndex
 			'确定
 			Case 0
 				程序.写INI(致氢.交流辩论, 致氢.一意孤行, 复选框4.Checked, 配置文件路径)

@@ -54,9 +54,9 @@ Public Class 路径过滤窗口
     End Sub
 
     Private Sub 按钮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取消按钮.Click, 确定按钮.Click, 删除按钮.Click, 添加按钮.Click
-        ' Each button's Tag selects its action: 0 saves and closes, 1 closes, 2 opens the add
-        ' dialog and 3 removes an entry; any other Tag does nothing.
-        Select Case sender.tag
+        ' Each button's TabIndex selects its action: 0 saves and closes, 1 closes, 2 opens the add
+        ' dialog and 3 removes an entry; any other TabIndex does nothing.
+        Select Case sender.TabIndex
             Case 0
                 '写入配置
                 写INI("Setting", "禁止接收白名单中以外的其它路径", 复选框1.Checked, 配置文件路径)

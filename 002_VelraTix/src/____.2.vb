@@ -6,7 +6,7 @@ Imports System.Drawing.Imaging
 Partial Public Class 可调时钟
 
 
-    Private CenterPoint As Point
+    Private CenterPoint As New Point(127, 127)
 
     Private B As Bitmap
     Private _秒 As Bitmap

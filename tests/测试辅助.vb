@@ -1,0 +1,65 @@
+Imports System.Reflection
+
+''' <summary>
+''' 测试共用：每个测试从 PcSc 刚安装时的状态开始；测试中弹出的模式窗口由计时器关闭并记下。
+''' </summary>
+Public MustInherit Class 测试基类
+    Protected ReadOnly 程序目录 As String = Application.StartupPath
+    Protected ReadOnly 配置 As String = PcSc.配置文件路径
+
+    Protected Sub New()
+        IO.File.Copy(IO.Path.Combine(程序目录, "原始配置.ini"), 配置, True)
+        For Each 文件 As String In {"play.ini", "程序监控.txt", "白名单设置.安全接收"}
+            IO.File.Delete(IO.Path.Combine(程序目录, 文件))
+        Next
+        PcSc.sfzc = False
+        PcSc.监控时长 = 0
+        PcSc.cpuid = VelraTix.系统.获取CPU序列号()
+        窗口.主窗口 = Nothing
+        窗口.启动窗口 = Nothing
+    End Sub
+
+    Friend ReadOnly Property 窗口 As PcSc.My.MyProject.MyForms
+        Get
+            Return PcSc.My.MyProject.Forms
+        End Get
+    End Property
+
+    Protected Function 读(ByVal 节 As String, ByVal 键 As String) As String
+        Return VelraTix.程序.读INI(节, 键, Nothing, 配置)
+    End Function
+
+    ''' <summary>
+    ''' 调用窗体或控件的私有事件处理过程，如 Label 的 Click。
+    ''' </summary>
+    Protected Shared Sub 触发(ByVal 对象 As Object, ByVal 过程名 As String)
+        对象.GetType().GetMethod(过程名, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(对象, {对象, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' 运行 动作；其间新出现的模式窗口交给 处理（它负责关闭窗口），没有 处理 时以 回答 关闭。
+    ''' 返回这些窗口：消息框记其消息文本，其余记窗体的 Name。
+    ''' </summary>
+    Protected Shared Function 弹窗(ByVal 动作 As Action, Optional ByVal 回答 As DialogResult = DialogResult.OK, Optional ByVal 处理 As Action(Of Form) = Nothing) As List(Of String)
+        Dim 已有 As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim 记录 As New List(Of String)
+        Dim 时钟 As New Timer With {.Interval = 30}
+        AddHandler 时钟.Tick,
+            Sub()
+                For Each 窗 As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If 已有.Contains(窗) OrElse Not 窗.Modal OrElse Not 窗.Visible Then Continue For
+                    已有.Add(窗)
+                    Dim 消息 As FieldInfo = 窗.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    记录.Add(If(消息 Is Nothing, 窗.Name, CStr(消息.GetValue(窗))))
+                    If 处理 IsNot Nothing AndAlso 消息 Is Nothing Then 处理(窗) Else 窗.DialogResult = 回答
+                Next
+            End Sub
+        时钟.Start()
+        Try
+            动作()
+        Finally
+            时钟.Dispose()
+        End Try
+        Return 记录
+    End Function
+End Class

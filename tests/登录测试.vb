@@ -1,0 +1,29 @@
+Public Class 登录测试
+    Inherits 测试基类
+
+    <Fact>
+    Public Sub 初次以空框登录_显示主窗口并播放背景音乐()
+        Dim 登录 As New PcSc.登录窗口
+        登录.Show()
+        登录.登录系统()
+        Assert.True(窗口.主窗口.Visible)
+        Assert.Equal(WMPLib.WMPPlayState.wmppsPlaying, 窗口.启动窗口.AxWindowsMediaPlayer1.playState)
+    End Sub
+
+    <Fact>
+    Public Sub 输错_提示剩余次数_第四次隐藏登录窗口()
+        Dim 登录 As New PcSc.登录窗口
+        登录.Show()
+        Dim 消息 = 弹窗(Sub()
+                          For i As Integer = 1 To 3
+                              登录.原始密码框.Text = "错"
+                              登录.登录系统()
+                          Next
+                          登录.原用户名框.Text = "错"
+                          登录.登录系统()
+                      End Sub)
+        Assert.Equal({"密码错误,您还有3次机会!", "密码错误,您还有2次机会!", "密码错误,您还有1次机会!", "密码错误3次,系统自动关闭!"}, 消息)
+        Assert.False(登录.Visible)
+        Assert.False(窗口.主窗口.Visible)
+    End Sub
+End Class
