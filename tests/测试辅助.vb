@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' 测试共用：每个测试从 PcSc 刚安装时的状态开始；测试中弹出的模式窗口由计时器关闭并记下。
+''' 测试共用：每个测试从 PcSc 刚安装时的状态开始；测试中弹出的模式窗口由计时器处理并记下。
 ''' </summary>
 Public MustInherit Class 测试基类
     Protected ReadOnly 程序目录 As String = Application.StartupPath
@@ -30,17 +30,18 @@ Public MustInherit Class 测试基类
     End Function
 
     ''' <summary>
-    ''' 调用窗体或控件的私有事件处理过程，如 Label 的 Click。
+    ''' 调用窗体或控件的私有事件处理过程，如 Label 的 Click；发送者默认是对象本身。
     ''' </summary>
-    Protected Shared Sub 触发(ByVal 对象 As Object, ByVal 过程名 As String)
-        对象.GetType().GetMethod(过程名, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(对象, {对象, EventArgs.Empty})
+    Protected Shared Sub 触发(ByVal 对象 As Object, ByVal 过程名 As String, Optional ByVal 发送者 As Object = Nothing, Optional ByVal 参数 As EventArgs = Nothing)
+        对象.GetType().GetMethod(过程名, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(对象, {If(发送者, 对象), If(参数, EventArgs.Empty)})
     End Sub
 
     ''' <summary>
-    ''' 运行 动作；其间新出现的模式窗口交给 处理（它负责关闭窗口），没有 处理 时以 回答 关闭。
-    ''' 返回这些窗口：消息框记其消息文本，其余记窗体的 Name。
+    ''' 运行 动作；其间新出现的模式窗口由计时器处理并记下。消息框记消息文本，先调用 消息时，再以 回答 关闭；
+    ''' 其他窗口记窗体的 Name，交给 处理（在该窗口的消息循环里运行，由它关闭窗口），没有 处理 时以 回答 关闭。
     ''' </summary>
-    Protected Shared Function 弹窗(ByVal 动作 As Action, Optional ByVal 回答 As DialogResult = DialogResult.OK, Optional ByVal 处理 As Action(Of Form) = Nothing) As List(Of String)
+    Protected Shared Function 弹窗(ByVal 动作 As Action, Optional ByVal 回答 As DialogResult = DialogResult.OK,
+                                 Optional ByVal 处理 As Action(Of Form) = Nothing, Optional ByVal 消息时 As Action = Nothing) As List(Of String)
         Dim 已有 As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim 记录 As New List(Of String)
         Dim 时钟 As New Timer With {.Interval = 30}
@@ -50,8 +51,14 @@ Public MustInherit Class 测试基类
                     If 已有.Contains(窗) OrElse Not 窗.Modal OrElse Not 窗.Visible Then Continue For
                     已有.Add(窗)
                     Dim 消息 As FieldInfo = 窗.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    记录.Add(If(消息 Is Nothing, 窗.Name, CStr(消息.GetValue(窗))))
-                    If 处理 IsNot Nothing AndAlso 消息 Is Nothing Then 处理(窗) Else 窗.DialogResult = 回答
+                    If 消息 IsNot Nothing Then
+                        记录.Add(CStr(消息.GetValue(窗)))
+                        If 消息时 IsNot Nothing Then 消息时()
+                        窗.DialogResult = 回答
+                    Else
+                        记录.Add(窗.Name)
+                        If 处理 Is Nothing Then 窗.DialogResult = 回答 Else 窗.BeginInvoke(处理, 窗)
+                    End If
                 Next
             End Sub
         时钟.Start()

@@ -26,4 +26,25 @@ Public Class 登录测试
         Assert.False(登录.Visible)
         Assert.False(窗口.主窗口.Visible)
     End Sub
+
+    <Fact>
+    Public Sub 切换账户打开大软键盘_按键写入密码框_最多16个字符()
+        Dim 登录 As New PcSc.登录窗口
+        登录.Show()
+        触发(登录, "Lbl3_Click")
+        Dim 键盘 As VelraTix.大软键盘 = Application.OpenForms.OfType(Of VelraTix.大软键盘)().Single()
+        Dim 按键 = Function(文字 As String) 键盘.Controls.Cast(Of Button)().Single(Function(b) b.Text = 文字)
+        按键("a").PerformClick()
+        按键("大小写").PerformClick()
+        按键("B").PerformClick()
+        按键("7").PerformClick()
+        Assert.Equal("aB7", 登录.原始密码框.Text)
+        按键("退格").PerformClick()
+        For i As Integer = 1 To 20
+            按键("1").PerformClick()
+        Next
+        Assert.Equal("aB" & New String("1"c, 14), 登录.原始密码框.Text)
+        按键("关闭").PerformClick()
+        Assert.True(键盘.IsDisposed)
+    End Sub
 End Class

@@ -13,7 +13,7 @@ Partial Public Class 可调时钟
     Private _时 As Bitmap
     Private _分 As Bitmap
 
-    Private Dt As DateTime
+    Private Dt As DateTime = DateTime.Now
     Private _SelLayer As Integer
     Private _PM As Boolean
 
