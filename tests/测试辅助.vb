@@ -38,7 +38,7 @@ Public MustInherit Class 测试基类
 
     ''' <summary>
     ''' 运行 动作；其间新出现的模式窗口由计时器处理并记下。消息框记消息文本，先调用 消息时，再以 回答 关闭；
-    ''' 其他窗口记窗体的 Name，交给 处理（在该窗口的消息循环里运行，由它关闭窗口），没有 处理 时以 回答 关闭。
+    ''' 其他窗口记窗体的类名，交给 处理（在该窗口的消息循环里运行，由它关闭窗口；它的异常记入结果），没有 处理 时以 回答 关闭。
     ''' </summary>
     Protected Shared Function 弹窗(ByVal 动作 As Action, Optional ByVal 回答 As DialogResult = DialogResult.OK,
                                  Optional ByVal 处理 As Action(Of Form) = Nothing, Optional ByVal 消息时 As Action = Nothing) As List(Of String)
@@ -56,8 +56,20 @@ Public MustInherit Class 测试基类
                         If 消息时 IsNot Nothing Then 消息时()
                         窗.DialogResult = 回答
                     Else
-                        记录.Add(窗.Name)
-                        If 处理 Is Nothing Then 窗.DialogResult = 回答 Else 窗.BeginInvoke(处理, 窗)
+                        记录.Add(窗.GetType().Name)
+                        If 处理 Is Nothing Then
+                            窗.DialogResult = 回答
+                        Else
+                            '处理 中的异常（包括断言失败）记下并关闭窗口，测试随之失败
+                            窗.BeginInvoke(Sub()
+                                              Try
+                                                  处理(窗)
+                                              Catch ex As Exception
+                                                  记录.Add(ex.ToString())
+                                                  窗.Close()
+                                              End Try
+                                          End Sub)
+                        End If
                     End If
                 Next
             End Sub

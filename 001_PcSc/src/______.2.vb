@@ -55,10 +55,10 @@ Public Class 修改命令窗口
 
             软件设置窗口.运行命令文本框.Text = xmz
             新命令文本框.Text = ""
+            Call 程序辅助类.弹出消息("修改成功！")
             ' Closing raises FormClosed, which disposes this form, so no control of this dialog
             ' may be touched after this line.
             Me.Close()
-            Call 程序辅助类.弹出消息("修改成功！")
         Catch ex As Exception
             Call 程序辅助类.弹出消息("修改失败！原因：" & ex.Message)
         End Try

@@ -107,7 +107,7 @@ Public Class 定时设置窗口B
         Dim ecfg, sspz, icfg As String
         Dim rox As Integer
         Dim ret As Integer
-        Dim risj As Date
+        Dim risj As String
         ecfg = INI.读INI("设置", "定时配置", "", 配置文件路径)
         icfg = INI.读INI("设置", "间隔配置", "", 配置文件路径)
         sspz = INI.读INI("设置", "睡眠配置", "", 配置文件路径)
@@ -116,8 +116,8 @@ Public Class 定时设置窗口B
         BJPW_TW = Split(icfg, "|")(2)
         BJPW_PW = Split(sspz, "|")(2)
         Dim tz_sj As Date = Me.时间文本框.Value
-        ' Going through this format drops fractions of a second from the picked time.
-        risj = tz_sj.ToString("yyyy-MM-dd HH:mm:ss")
+        ' Only the time of day is stored; 加载定时设置 and 定时剩余时间 put today's date in front of it.
+        risj = tz_sj.ToString("HH:mm:ss")
 
         ' Total seconds, e.g. 2 minutes 5 seconds gives 125. The maximum is 999*60+59 = 59999.
         ret = CInt(Me.延时分文本框.Value * 60 + Me.延时秒文本框.Value)
