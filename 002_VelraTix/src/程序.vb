@@ -20,11 +20,11 @@ Public Module 程序
     ''' </summary>
     Public Sub 写INI(ByVal 节 As String, ByVal 键 As String, ByVal 值 As String, ByVal 文件路径 As String)
         Dim 行 As New List(Of String)(读取行(文件路径))
-        Dim 位置 As Integer = 查找(行.ToArray(), 节, 键)
+        Dim 位置 As Integer = 查找(行, 节, 键)
         If 位置 >= 0 Then
             行(位置) = 键 & "=" & 值
         Else
-            位置 = 查找(行.ToArray(), 节, Nothing)
+            位置 = 查找(行, 节, Nothing)
             If 位置 < 0 Then
                 行.Add("[" & 节 & "]")
                 位置 = 行.Count - 1
@@ -41,9 +41,9 @@ Public Module 程序
     ''' <summary>
     ''' 返回 节 中 键 所在的行号；键为 Nothing 时返回节头的行号；找不到返回 -1。
     ''' </summary>
-    Private Function 查找(ByVal 行() As String, ByVal 节 As String, ByVal 键 As String) As Integer
+    Private Function 查找(ByVal 行 As IList(Of String), ByVal 节 As String, ByVal 键 As String) As Integer
         Dim 在节中 As Boolean = False
-        For i As Integer = 0 To 行.Length - 1
+        For i As Integer = 0 To 行.Count - 1
             Dim s As String = 行(i).Trim()
             If s.StartsWith("[") AndAlso s.EndsWith("]") Then
                 在节中 = String.Equals(s.Substring(1, s.Length - 2).Trim(), 节, StringComparison.OrdinalIgnoreCase)
