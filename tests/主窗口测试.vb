@@ -78,7 +78,7 @@ Public Class 主窗口测试
     End Sub
 
     <Fact>
-    Public Sub 注册窗口_显示并复制机器码_错误的注册码被拒绝()
+    Public Sub 注册窗口_显示并复制机器码_帮助与链接_错误的注册码被拒绝()
         Dim 主 = 窗口.主窗口
         主.Show()
         Dim 注册 As PcSc.软件注册窗口 = Nothing
@@ -87,6 +87,10 @@ Public Class 主窗口测试
                 注册 = CType(窗, PcSc.软件注册窗口)
                 Assert.Equal(PcSc.cpuid, 注册.机器码文本框.Text)
                 注册.复制按钮.PerformClick()
+                '帮助与两个链接标签交给 ShellExecute，静静返回
+                注册.帮助按钮.PerformClick()
+                触发(注册, "标签_Click", 注册.标签4)
+                触发(注册, "标签_Click", 注册.标签5)
                 注册.注册码文本框.Text = "错误的注册码"
                 注册.验证码按钮.PerformClick()
                 注册.取消按钮.PerformClick()

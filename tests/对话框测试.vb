@@ -87,18 +87,18 @@ Public Class 对话框测试
     End Sub
 
     <Fact>
-    Public Sub 高级控制_第7项切换任务管理器策略_重开显示保存的值()
+    Public Sub 高级控制_禁用任务管理器切换策略_重开显示保存的值()
         Dim 高级 As New PcSc.高级控制窗口
         高级.Show()
-        高级.复选框7.Checked = True
+        高级.复选框10.Checked = True
         高级.确定按钮.PerformClick()
-        Assert.Equal("0,0,0,0,0,0,1,0,0,0,0,", 读("Control", "AdvancedSet"))
+        Assert.Equal("0,0,0,0,0,0,0,0,0,1,0,", 读("Control", "AdvancedSet"))
         Dim 策略 = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\System"
         Assert.Equal(1, Registry.GetValue(策略, "DisableTaskMgr", Nothing))
         高级 = New PcSc.高级控制窗口
         高级.Show()
-        Assert.True(高级.复选框7.Checked)
-        高级.复选框7.Checked = False
+        Assert.True(高级.复选框10.Checked)
+        高级.复选框10.Checked = False
         高级.确定按钮.PerformClick()
         Assert.Equal(0, Registry.GetValue(策略, "DisableTaskMgr", Nothing))
     End Sub
@@ -234,7 +234,8 @@ Public Class 对话框测试
         监视.Show()
         Assert.True(监视.单选框1.Checked)
         Assert.True(监视.过滤按钮.Enabled)
-        监视.取消按钮.PerformClick()
+        Assert.Equal(程序目录, 监视.路径文本框.Text)
+        Assert.Empty(弹窗(Sub() 监视.确定按钮.PerformClick()))
         Assert.True(监视.IsDisposed)
     End Sub
 

@@ -23,6 +23,7 @@ Public Class 文件监视窗口
 		If 程序.读INI(致氢.交流辩论, 致氢.心高气傲, "", 配置文件路径) = 致氢.四二 Then
 			单选框1.Checked = True
 			Panel2.Enabled = True
+			路径文本框.Text = 程序.读INI(致氢.交流辩论, 致氢.青出于蓝, "", 配置文件路径)
 			复选框3.Enabled = False
 			视图列表框.Enabled = False
 		Else

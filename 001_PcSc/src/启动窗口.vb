@@ -20,7 +20,7 @@ Public Class 启动窗口
         Me.Hide()
         登录窗口.ShowDialog()
         '取消登录或输错三次后结束程序
-        If Not 主窗口.Visible Then Me.Close()
+        If Not 主窗口.Visible Then Application.Exit()
     End Sub
 
     '程序运行期间每秒累加监控时长（试用期按它计算）
