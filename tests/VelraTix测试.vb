@@ -91,6 +91,12 @@ Public Class VelraTix测试
     End Sub
 
     <Fact>
+    Public Sub 屏幕_设置与恢复分辨率_替身下静静返回()
+        屏幕.设置分辨率(800, 600)
+        屏幕.恢复分辨率()
+    End Sub
+
+    <Fact>
     Public Sub 窗体_程序名与类名互查_活动窗口为空()
         Assert.Equal("CalcFrame", 窗体.程序类名(系统.计算器.程序名))
         Assert.Equal("HexinMainWindowClass", 窗体.程序类名(系统.同花顺.程序名))
@@ -204,6 +210,19 @@ Public Class VelraTix测试
         '三点：时针指向右方，围绕表盘中心
         Assert.Equal(Color.Black.ToArgb(), 表.GetPixel(127 + 40, 127).ToArgb())
         Assert.NotEqual(Color.Black.ToArgb(), 表.GetPixel(127, 127 - 40).ToArgb())
+        '上午白色表盘，下午灰色表盘
+        Assert.Equal(Color.White.ToArgb(), 表.GetPixel(70, 180).ToArgb())
+        时钟.设置时间(#3:00:00 PM#)
+        Assert.Equal(Color.FromArgb(217, 217, 217).ToArgb(), CType(时钟.BackgroundImage, Bitmap).GetPixel(70, 180).ToArgb())
+        '按住分针拖到正下方是 30 分，拖到正左方是 45 分
+        Dim 调到 As New List(Of DateTime)
+        AddHandler 时钟.时间调整, Sub(新时间) 调到.Add(新时间)
+        时钟.允许用户调整 = True
+        时钟.Size = New Size(255, 255) '与表盘一样大，不随窗体的字体缩放
+        触发(时钟, "可调时钟_MouseDown", 参数:=New MouseEventArgs(MouseButtons.Left, 1, 125, 57, 0))
+        触发(时钟, "可调时钟_MouseMove", 参数:=New MouseEventArgs(MouseButtons.Left, 0, 127, 187, 0))
+        触发(时钟, "可调时钟_MouseMove", 参数:=New MouseEventArgs(MouseButtons.Left, 0, 67, 127, 0))
+        Assert.Equal({#3:30:00 PM#.TimeOfDay, #3:45:00 PM#.TimeOfDay}, 调到.Select(Function(时) 时.TimeOfDay))
         Dim 字 As New Bitmap(6, 4)
         字.SetPixel(1, 1, Color.FromArgb(255, 230, 10, 10))
         LED.传入图像 = 字
@@ -265,6 +284,10 @@ Public Class VelraTix测试
             Assert.IsType(Of DSTextBoxDesigner)(宿主.GetDesigner(框))
             Assert.Equal("DSTextBox", 框.TB.Site.Name)
             Assert.Same(框.TextBox, 框.TB)
+            '设计器不显示 FilterAttributes 中的属性
+            Dim 属性 = ComponentModel.TypeDescriptor.GetProperties(框)
+            Assert.Null(属性("Size"))
+            Assert.NotNull(属性("TextBoxWidth"))
         End Using
     End Sub
 End Class

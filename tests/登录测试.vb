@@ -34,6 +34,12 @@ Public Class 登录测试
         触发(登录, "Lbl3_Click")
         Dim 键盘 As VelraTix.大软键盘 = Application.OpenForms.OfType(Of VelraTix.大软键盘)().Single()
         Dim 按键 = Function(文字 As String) 键盘.Controls.Cast(Of Button)().Single(Function(b) b.Text = 文字)
+        '按键互不重叠，都在键盘之内；密码框里的文本框保持设计器给的宽度（169，框宽 190，随字体一起缩放）
+        Dim 全部 = 键盘.Controls.Cast(Of Control)().ToList()
+        Assert.All(全部, Sub(键) Assert.True(键盘.ClientRectangle.Contains(键.Bounds), 键.Text))
+        Assert.DoesNotContain(全部, Function(键) 全部.Any(Function(另一个) 另一个 IsNot 键 AndAlso 另一个.Bounds.IntersectsWith(键.Bounds)))
+        Dim 框 = 登录.原始密码框
+        Assert.InRange(框.TextBox.Width, 框.Width * 169 \ 190 - 1, 框.Width * 169 \ 190 + 1)
         按键("a").PerformClick()
         按键("大小写").PerformClick()
         按键("B").PerformClick()

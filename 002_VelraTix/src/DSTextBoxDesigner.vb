@@ -28,4 +28,12 @@ Public Class DSTextBoxDesigner : Inherits ControlDesigner
          "Cursor", "Dock", "DockPadding", "Enabled", "FlatStyle", "Font", "ForeColor", "ImeMode", "Location", "Margin", "MaximumSize", "MinimumSize", _
          "Padding", "RightToLeft", "Size", "Tag", "TextAlign", "UseVisualStyleBackColor", "Visible"}
 
+    '设计器里不显示 FilterAttributes 中的属性
+    Protected Overrides Sub PostFilterProperties(ByVal properties As System.Collections.IDictionary)
+        MyBase.PostFilterProperties(properties)
+        For Each 属性 As String In FilterAttributes
+            properties.Remove(属性)
+        Next
+    End Sub
+
 End Class

@@ -95,7 +95,7 @@ Public Class 屏幕
         End Try
     End Function
     Private Declare Auto Function ChangeDisplaySettings Lib "user32.dll" (<[In]> ByRef lpDevMode As DEVMODE, ByVal dwFlags As Int32) As Int32
-    Private Declare Auto Function EnumDisplaySettings Lib "user32.dll" (ByVal lpszDeviceName As String, ByVal iModeNum As Int32, ByRef lpDevMode As DEVMODE) As Boolean
+    Private Declare Auto Function EnumDisplaySettings Lib "user32.dll" (<MarshalAs(UnmanagedType.LPTStr)> ByVal lpszDeviceName As String, ByVal iModeNum As Int32, ByRef lpDevMode As DEVMODE) As Boolean
     Private Declare Function PostMessage Lib "USER32" Alias "PostMessageA" (ByVal hWnd As Int32, ByVal wMsg As Int32, ByVal wParam As Int32, ByVal lParam As Int32) As Int32
     <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Sequential, CharSet:=CharSet.Auto)> _
     Private Structure DEVMODE

@@ -41,6 +41,8 @@ Partial Public Class 可调时钟
             B = New Bitmap(255, 255)
 
             Ang = GetAng(Dt)
+            '12 点及以后用下午的表盘
+            _PM = Dt.Hour >= 12
 
             Using Gf As Graphics = Graphics.FromImage(B)
 
@@ -256,7 +258,7 @@ Partial Public Class 可调时钟
         End If
         If Ph.X = 0 AndAlso Ph.Y > 0 Then
             Ag = 90 - Math.Asin(Math.Abs(Ph.X) / Ag) / Math.PI * 180
-
+            Ag = Ag + 90
         End If
         If Ph.X = 0 AndAlso Ph.Y < 0 Then
             Ag = 90 - Math.Asin(Math.Abs(Ph.Y) / Ag) / Math.PI * 180
@@ -264,7 +266,7 @@ Partial Public Class 可调时钟
         End If
         If Ph.X < 0 AndAlso Ph.Y = 0 Then
             Ag = 90 - Math.Asin(Math.Abs(Ph.X) / Ag) / Math.PI * 180
-
+            Ag = Ag + 270
         End If
         If Ph.X > 0 AndAlso Ph.Y = 0 Then
             Ag = 90 - Math.Asin(Math.Abs(Ph.Y) / Ag) / Math.PI * 180

@@ -17,7 +17,7 @@ Public Class 大软键盘
         Me.ClientSize = New Size(1170, 389)
         For 行 As Integer = 0 To 按键行.Length - 1
             For 列 As Integer = 0 To 按键行(行).Length - 1
-                添加按键(按键行(行)(列), My.Resources.Resource1.key_1, 10 + 行 * 40 + 列 * 115, 10 + 行 * 95, 105)
+                添加按键(按键行(行)(列), My.Resources.Resource1.key_1, 10 + 行 * 30 + 列 * 100, 10 + 行 * 95, 90)
             Next
         Next
         添加按键("大小写", My.Resources.Resource1.key_2, 860, 295, 145)

@@ -51,14 +51,6 @@ Public Class 密码框
     End Property
 
     Public Property TextBoxWidth As Integer
-        Get
-            Return 文本框.Width
-        End Get
-        Set(ByVal value As Integer)
-            文本框.Width = value
-        End Set
-    End Property
-
     Public Property TextHeader As String
     Public Property 父控件上边距 As String
     Public Property 父控件左边距 As String
