@@ -30,9 +30,7 @@ Public Class 限制
     ''' 结束资源管理器进程，系统随即重新启动它，策略由此生效。
     ''' </summary>
     Public Shared Sub 重启资源管理器()
-        For Each 进程 As Process In Process.GetProcessesByName("explorer")
-            进程.Kill()
-        Next
+        程序.结束进程("explorer")
     End Sub
 
     ''' <summary>
