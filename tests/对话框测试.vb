@@ -44,6 +44,7 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 定时设置_保存间隔任务与锁机密码_重开显示_拖动分针改时间()
+        删去键("定时配置", "间隔配置", "睡眠配置") '初次运行：配置里还没有这些键
         Dim 定时 As New PcSc.定时设置窗口B
         定时.Show()
         Assert.False(定时.复选框2.Checked)
@@ -88,8 +89,10 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 高级控制_禁用任务管理器切换策略_重开显示保存的值()
+        删去键("AdvancedSet") '初次运行：配置里还没有这些键
         Dim 高级 As New PcSc.高级控制窗口
         高级.Show()
+        Assert.True(高级.Visible) '载入时出错的窗口不会显示
         高级.复选框10.Checked = True
         高级.确定按钮.PerformClick()
         Assert.Equal("0,0,0,0,0,0,0,0,0,1,0,", 读("Control", "AdvancedSet"))
@@ -146,9 +149,9 @@ Public Class 对话框测试
                 CType(窗, PcSc.添加磁盘窗口).确定按钮.PerformClick()
             End Sub)
         Assert.Equal({"添加磁盘窗口"}, 弹出)
-        Assert.Equal("D:\8|F:\16|", 读("设置", "磁盘"))
+        Assert.Equal("D:\8|F:\32|", 读("设置", "磁盘"))
         Dim 资源管理器策略 = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
-        Assert.Equal(24, Registry.GetValue(资源管理器策略, "NoDrives", Nothing))
+        Assert.Equal(40, Registry.GetValue(资源管理器策略, "NoDrives", Nothing))
         Assert.Equal({"D:", "F:"}, 控制.磁盘列表.Items.Cast(Of ListViewItem).Select(Function(项) 项.SubItems(1).Text))
         Assert.Equal("修改", 控制.添加按钮.Text)
         触发(控制, "取消按钮_Click")
@@ -176,6 +179,7 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 监控设置_添加禁止窗口加入列表_确定后写入play_ini()
+        删去键("h1", "h2") '初次运行：配置里还没有这些键
         Dim 监控 = 窗口.监控设置窗口
         监控.Show()
         监控.复选框2.Checked = True
@@ -187,6 +191,13 @@ Public Class 对话框测试
                 CType(窗, PcSc.添加禁止窗口).确定按钮.PerformClick()
             End Sub)
         Assert.Equal({"记事本"}, 监控.列表框.Items.Cast(Of String))
+        '写不进 play.ini 时提示，窗口留着，列表不丢
+        Dim 列表文件 = IO.Path.Combine(程序目录, "play.ini")
+        IO.File.Delete(列表文件)
+        IO.Directory.CreateDirectory(列表文件)
+        Assert.StartsWith("保存失败！原因：", 弹窗(Sub() 监控.确定按钮.PerformClick()).Single())
+        Assert.False(监控.IsDisposed)
+        IO.Directory.Delete(列表文件)
         监控.确定按钮.PerformClick()
         Assert.Equal({"记事本"}, IO.File.ReadAllLines(IO.Path.Combine(程序目录, "play.ini")))
         Assert.Equal("True", 读("set", "h2"))
@@ -198,6 +209,7 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 程序监控_只收exe程序_确定后写入程序监控_txt()
+        删去键("复选框") '初次运行：配置里还没有这些键
         Dim 监控 As New PcSc.程序监控窗口
         监控.Show()
         监控.复选框1.Checked = True
@@ -216,6 +228,7 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 文件监视_保存单个文件夹模式_过滤按钮打开路径过滤窗口()
+        删去键("沉鱼落雁", "松赞干布", "一意孤行") '初次运行：配置里还没有这些键
         Dim 监视 As New PcSc.文件监视窗口
         监视.Show()
         Assert.Equal(3, 监视.视图列表框.LargeImageList.Images.Count)
@@ -241,6 +254,7 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 路径过滤_添加过滤窗口加入路径_确定后写入白名单()
+        删去键("禁止接收白名单中以外的其它路径", "只接受白名单路径中的") '初次运行：配置里还没有这些键
         Dim 过滤 = 窗口.路径过滤窗口
         过滤.Show()
         过滤.复选框2.Checked = True
@@ -270,6 +284,7 @@ Public Class 对话框测试
 
     <Fact>
     Public Sub 记录设置_保存界面色彩分组_重开选中它()
+        删去键("指定界面色彩") '初次运行：配置里还没有这些键
         Dim 记录 As New PcSc.记录设置窗口
         记录.Show()
         Assert.False(记录.Panel1.Enabled)
@@ -293,6 +308,13 @@ Public Class 对话框测试
         设置.Show()
         Assert.False(设置.热键框A.Enabled)
         Assert.True(设置.提示标签.Visible)
+        '没改动的提示文字不当作命令
+        Assert.Equal({"修改命令窗口", "命令不能为空！"}, 弹窗(Sub() 设置.修改按钮.PerformClick(), 处理:=
+            Sub(窗)
+                CType(窗, PcSc.修改命令窗口).新命令文本框.Text = "最好不要超过20个汉字.."
+                CType(窗, PcSc.修改命令窗口).确定按钮.PerformClick()
+                窗.Close()
+            End Sub))
         For Each 命令 As String In {"pcsc", "guanli"}
             Dim 弹出 = 弹窗(Sub() 设置.修改按钮.PerformClick(), 处理:=
                 Sub(窗)

@@ -30,6 +30,13 @@ Public MustInherit Class 测试基类
     End Function
 
     ''' <summary>
+    ''' 从配置里删去这些键，如同它们还没有写过。
+    ''' </summary>
+    Protected Sub 删去键(ByVal ParamArray 键() As String)
+        IO.File.WriteAllLines(配置, IO.File.ReadAllLines(配置).Where(Function(行) Not 键.Any(Function(名) 行.StartsWith(名 & "="))))
+    End Sub
+
+    ''' <summary>
     ''' 调用窗体或控件的私有事件处理过程，如 Label 的 Click；发送者默认是对象本身。
     ''' </summary>
     Protected Shared Sub 触发(ByVal 对象 As Object, ByVal 过程名 As String, Optional ByVal 发送者 As Object = Nothing, Optional ByVal 参数 As EventArgs = Nothing)

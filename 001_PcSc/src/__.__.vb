@@ -55,7 +55,7 @@ Public Class 记录设置窗口
     '界面加载设置
     Private Sub 界面加载设置()
 
-        复选框4.Checked = 读INI("界面设置", "指定界面色彩", "", 配置文件路径)
+        复选框4.Checked = 读INI("界面设置", "指定界面色彩", "False", 配置文件路径)
 
         ' Set explicitly because assigning False to an unchecked box raises no CheckedChanged, so
         ' the panel would stay enabled.

@@ -7,7 +7,7 @@ Public Class 程序监控窗口
         Me.Dispose()
     End Sub
     Private Sub 程序监控窗口_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        复选框1.Checked = 程序.读INI("客户端", "复选框", "", 配置文件路径)
+        复选框1.Checked = 程序.读INI("客户端", "复选框", "False", 配置文件路径)
         If 复选框1.Checked = True Then
             Panel1.Enabled = True
 
@@ -26,9 +26,8 @@ Public Class 程序监控窗口
         ' Save reuses file number 1, so this file must be closed before saving.
         FileOpen(1, FilePath, OpenMode.Input)
         Do While Not EOF(1)
-            ' Input splits on commas as well as line ends, so a saved entry containing a comma
-            ' comes back as two list items.
-            Input(1, strData)
+            ' Save writes one entry per line, so each line is read back whole, commas included.
+            strData = LineInput(1)
             列表框.Items.Add(strData)
             My.Application.DoEvents()
         Loop
@@ -86,9 +85,9 @@ Public Class 程序监控窗口
                 Else
                     Dim Xianshi As String
                     Xianshi = Strings.Right(TextBox1.Text, 4)
-                    ' Only ".exe" or ".EXE" passes, so "a.Exe" is rejected; text shorter than four
-                    ' characters is compared whole, and duplicates are not checked.
-                    If Xianshi = ".exe" Or Xianshi = ".EXE" Then
+                    ' ".exe" passes in any letter case; text shorter than four characters is
+                    ' compared whole, and duplicates are not checked.
+                    If Xianshi.ToLower = ".exe" Then
                         列表框.Items.Add(TextBox1.Text)
                         程序辅助类.弹出消息("添加程序成功")
                     Else

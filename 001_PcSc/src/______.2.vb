@@ -35,8 +35,8 @@ Public Class 修改命令窗口
         Dim xmz_jc As String = 文件相关.解密(程序.读INI("配置文件", "快捷方式文件名", "", 配置文件路径))
         Dim xmz As String = 新命令文本框.Text
         Dim tbml As String = Application.StartupPath & "\" & My.Application.Info.AssemblyName & ".exe" ''程序路径
-        ' An empty name stops here, before any shortcut or setting changes.
-        If xmz = "" Then
+        ' An empty name, or the hint left unedited, stops here, before any shortcut or setting changes.
+        If xmz = "" Or xmz = "最好不要超过20个汉字.." Then
             Call 程序辅助类.弹出消息("命令不能为空！")
             Exit Sub
         End If

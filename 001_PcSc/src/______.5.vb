@@ -6,9 +6,9 @@ Public Class 文件监视窗口
 #Region "窗体事件"
 	Private Sub 文件监控窗口_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		加载磁盘()
-		复选框1.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.沉鱼落雁, "", 配置文件路径))
-		复选框2.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.松赞干布, "", 配置文件路径))
-		复选框4.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.一意孤行, "", 配置文件路径))
+		复选框1.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.沉鱼落雁, "False", 配置文件路径))
+		复选框2.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.松赞干布, "False", 配置文件路径))
+		复选框4.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.一意孤行, "False", 配置文件路径))
 		' This is the same enable rule as 复选框_CheckedChanged TabIndex 1, so keep the two in step.
 		If 复选框2.Checked = False Then
 			Panel1.Enabled = False

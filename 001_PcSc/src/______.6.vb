@@ -62,9 +62,9 @@ Public Class 添加磁盘窗口
         For i As Integer = cst To Me.磁盘列表.CheckedItems.Count - 1
             Dim cee As Integer = Me.磁盘列表.CheckedItems(i).Index
             text = Me.磁盘列表.CheckedItems(i).Text
-            ' Each checked disk adds 2^(list index + 3), keyed by its row, not its drive letter;
-            ' checked rows 0 and 2 give 8 + 32 = 40 for 隐藏磁盘.
-            chengcheng = 计算次方(cee + 3)
+            ' Each checked disk adds 2^(letter - A), the bit 隐藏磁盘 uses for that drive letter;
+            ' checked D:\ and F:\ give 8 + 32 = 40.
+            chengcheng = 计算次方(Asc(text) - Asc("A"))
             mmm = mmm & text & chengcheng & "|"
             textstima += chengcheng
             If cee >= 0 Then

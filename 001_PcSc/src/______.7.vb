@@ -17,8 +17,8 @@ Public Class 添加禁止窗口
             Me.Cursor = New Cursor(光标句柄)
             Me.框架1.Cursor = New Cursor(光标句柄)
         End If
-        ' If the version check returns "False", the hint is real text and passes the non-empty
-        ' check below.
+        ' If the version check returns "False", the hint is real text; OK skips it when left
+        ' unedited.
         If 系统.版本() <> "False" Then
             窗体.设置水印文本(TextBox1, "输入窗体标题文本")
         Else
@@ -29,7 +29,7 @@ Public Class 添加禁止窗口
 
     Private Sub 确定按钮_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 确定按钮.Click
         ' Empty input still closes the dialog; duplicates are added again.
-        If TextBox1.Text <> "" Then
+        If TextBox1.Text <> "" And TextBox1.Text <> "输入窗体标题文本" Then
            监控设置窗口.列表框.Items.Add(TextBox1.Text)
             TextBox1.Text = ""
         End If

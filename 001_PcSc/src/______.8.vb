@@ -11,8 +11,8 @@ Public Class 监控设置窗口
 
     Private Sub 监控设置窗口_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        复选框1.Checked = CBool(程序.读INI("set", "h1", "", 配置文件路径))
-        复选框2.Checked = CBool(程序.读INI("set", "h2", "", 配置文件路径))
+        复选框1.Checked = CBool(程序.读INI("set", "h1", "False", 配置文件路径))
+        复选框2.Checked = CBool(程序.读INI("set", "h2", "False", 配置文件路径))
 
 
         ' Panel1 is enabled only while 复选框2 is checked. 复选框2_Click keeps the same rule.
@@ -33,9 +33,8 @@ Public Class 监控设置窗口
             列表框.Items.Clear()
             FileOpen(1, file, OpenMode.Input)
             Do Until EOF(1)
-                ' Input also stops at commas, so a line containing a comma loads as two separate
-                ' entries.
-                Input(1, data)
+                ' Save writes one entry per line, so each line is read back whole, commas included.
+                data = LineInput(1)
                 列表框.Items.Add(data)
                 My.Application.DoEvents()
             Loop
@@ -82,6 +81,10 @@ Public Class 监控设置窗口
                     Next
                     FileClose(1)
                 Catch ex As Exception
+                    ' The window stays open, so the list is not lost and can be saved again.
+                    FileClose(1)
+                    程序辅助类.弹出消息("保存失败！原因：" & ex.Message)
+                    Exit Sub
                 End Try
             End If
             程序辅助类.监控明细()

@@ -11,8 +11,8 @@ Public Class 路径过滤窗口
 
     Private Sub 路径过滤窗口_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '读取配置
-        复选框1.Checked = 读INI("Setting", "禁止接收白名单中以外的其它路径", "", 配置文件路径)
-        复选框2.Checked = 读INI("Setting", "只接受白名单路径中的", "", 配置文件路径)
+        复选框1.Checked = 读INI("Setting", "禁止接收白名单中以外的其它路径", "False", 配置文件路径)
+        复选框2.Checked = 读INI("Setting", "只接受白名单路径中的", "False", 配置文件路径)
         '如果不是禁用就可用
         If 复选框2.Checked = True Then
             ' Whitelist editing is enabled only in whitelist mode, the same rule as in the
@@ -35,8 +35,8 @@ Public Class 路径过滤窗口
         列表框.Items.Clear() '清空列表
         FileOpen(1, FileName, OpenMode.Input)
         Do Until EOF(1)
-            ' Each Input call reads one field, and the save branch writes one entry per line.
-            Input(1, filecontent)
+            ' The save branch writes one entry per line, so each line is read back whole.
+            filecontent = LineInput(1)
             列表框.Items.Add(filecontent)
             ' This lets the window keep handling messages while a long list loads.
             My.Application.DoEvents() '释放控制权
@@ -85,6 +85,10 @@ Public Class 路径过滤窗口
                         FileClose(1)
 
                     Catch ex As System.Exception
+                        ' The window stays open, so the list is not lost and can be saved again.
+                        FileClose(1)
+                        弹出消息("保存失败！原因：" & ex.Message)
+                        Exit Sub
                     End Try
                 End If
 
