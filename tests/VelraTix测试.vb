@@ -161,6 +161,14 @@ Public Class VelraTix测试
             线程.Join()
         End Using
         Assert.False(网络.保存网页图片(地址 & "a.png", IO.Path.Combine(程序目录, "网页图片.png")))
+        'https 地址照原样请求：本机的端口收到连接
+        Dim 监听 As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        监听.Start()
+        Dim 连接 = 监听.AcceptTcpClientAsync()
+        连接.ContinueWith(Sub(t) t.Result.Close())
+        Assert.False(网络.保存网页图片("https://127.0.0.1:" & CType(监听.LocalEndpoint, Net.IPEndPoint).Port & "/a.png", IO.Path.Combine(程序目录, "网页图片.png")))
+        Assert.True(连接.IsCompleted)
+        监听.Stop()
     End Sub
 
     <Fact>
@@ -229,6 +237,12 @@ Public Class VelraTix测试
         Dim 灯 = CType(LED.BackgroundImage, Bitmap)
         Assert.Equal(Color.FromArgb(255, 255, 60, 60).ToArgb(), 灯.GetPixel(2, 2).ToArgb())
         Assert.Equal(Color.FromArgb(255, 15, 15, 15).ToArgb(), 灯.GetPixel(0, 0).ToArgb())
+        '有灯落在控件外时，之前画好的灯照样显示
+        Dim 宽字 As New Bitmap(200, 4)
+        宽字.SetPixel(3, 0, Color.Lime)
+        宽字.SetPixel(150, 1, Color.Lime)
+        LED.传入图像 = 宽字
+        Assert.Equal(Color.FromArgb(255, 50, 255, 50).ToArgb(), CType(LED.BackgroundImage, Bitmap).GetPixel(6, 0).ToArgb())
         窗.Close()
     End Sub
 

@@ -34,6 +34,10 @@ Public Class LED字体
         If 文字层 Is Nothing Then
             Return
         End If
+        ' A zero-sized control, such as a docked one on a minimized form, has no mask to draw.
+        If Me.Width = 0 OrElse Me.Height = 0 Then
+            Return
+        End If
         ' Guards re-entry, since DoEvents below lets SizeChanged or the setter run mid-draw.
         If _IsBusy Then
             Return
@@ -73,8 +77,8 @@ Public Class LED字体
             Dim LEDR, LEDG, LEDB As Integer
             Dim R, G, B As Integer
             ' With the default sizes, pixel (i, ii) lights the lamp at (i*2, ii*2).
-            For i = 0 To 文字层.Width - 单个灯宽
-                For ii = 0 To 文字层.Height - 单个灯宽
+            For i = 0 To 文字层.Width - 1
+                For ii = 0 To 文字层.Height - 1
                     LED颜色 = Color.Transparent
                     R = i * 4
                     G = ii * (jBitmap.Width * 4)
@@ -87,7 +91,7 @@ Public Class LED字体
                     If NewColor(3) = 0 Then
                         '什么也不做
                     Else
-                        jg.Clip = New Region(New Rectangle(i * (单个灯宽), ii * (单个灯宽), LEDWidth, LEDWidth))
+                        jg.SetClip(New Rectangle(i * (单个灯宽), ii * (单个灯宽), LEDWidth, LEDWidth))
                         ' Example: a channel of 230 plus 50 gives 280, clamped to 255.
                         LEDR = NewColor(2) + LED增亮
                         LEDG = NewColor(1) + LED增亮
@@ -98,9 +102,13 @@ Public Class LED字体
                         LEDR = If(LEDR > 255, 255, LEDR) '限制最高值
                         LEDG = If(LEDG > 255, 255, LEDG) '限制最高值
                         LEDB = If(LEDB > 255, 255, LEDB) '限制最高值
-                        jg.FillRectangle(New SolidBrush(Color.FromArgb(NewColor(3), LEDR, LEDG, LEDB)), New Rectangle(i * (单个灯宽), ii * (单个灯宽), LEDWidth, LEDWidth))
-                        ' Clears _IsBusy before leaving, or every later redraw would be skipped.
+                        Using 灯刷 As New SolidBrush(Color.FromArgb(NewColor(3), LEDR, LEDG, LEDB))
+                            jg.FillRectangle(灯刷, New Rectangle(i * (单个灯宽), ii * (单个灯宽), LEDWidth, LEDWidth))
+                        End Using
+                        ' Shows the lamps drawn so far and clears _IsBusy before leaving, or every
+                        ' later redraw would be skipped.
                         If i * (单个灯宽) > Me.Width OrElse ii * (单个灯宽) > Me.Height Then
+                            Me.BackgroundImage = 遮罩层
                             _IsBusy = False
                             Return
                         End If

@@ -4,17 +4,17 @@ Imports System.Security.Principal
 Imports System.IO
 
 Public Class 文件
-    Private Declare Function SHBrowseForFolder Lib "Shell32" Alias "SHBrowseForFolder" (ByRef lpbi As BrowseInfo) As Integer
-    Private Declare Function SHGetPathFromIDList Lib "Shell32" Alias "SHGetPathFromIDList" (ByVal pidList As Integer, ByVal lpBuffer As String) As Integer
+    Private Declare Function SHBrowseForFolder Lib "Shell32" Alias "SHBrowseForFolder" (ByRef lpbi As BrowseInfo) As IntPtr
+    Private Declare Function SHGetPathFromIDList Lib "Shell32" Alias "SHGetPathFromIDList" (ByVal pidList As IntPtr, ByVal lpBuffer As String) As Integer
     Private Declare Function lstrcat Lib "kernel32" Alias "lstrcatA" (ByVal lpString1 As String, ByVal lpString2 As String) As Integer
     Private Structure BrowseInfo
-        Dim hWndOwner As Integer
-        Dim pIDLRoot As Integer
-        Dim pszDisplayName As Integer
+        Dim hWndOwner As IntPtr
+        Dim pIDLRoot As IntPtr
+        Dim pszDisplayName As IntPtr
         Dim lpszTitle As String
         Dim ulFlags As Integer
-        Dim lpfnCallback As Integer
-        Dim lParam As Integer
+        Dim lpfnCallback As IntPtr
+        Dim lParam As IntPtr
         Dim iImage As Integer
     End Structure
     ''' <summary>
@@ -148,20 +148,22 @@ Public Class 文件
     End Function
     Public Shared Function 浏览文件或文件夹(ByVal fHandle As Integer, ByVal bTitle As String) As String
         Dim bi As BrowseInfo
-        Dim intSHFolder As Integer
+        Dim intSHFolder As IntPtr
         Dim strSHPath As String
         浏览文件或文件夹 = ""
         Try
-            bi.hWndOwner = fHandle
+            bi.hWndOwner = New IntPtr(fHandle)
             bi.lpszTitle = bTitle
             ' &H4000 is BIF_BROWSEINCLUDEFILES, which lets files as well as folders be picked.
             bi.ulFlags = &H4000
-            bi.pIDLRoot = 0
+            bi.pIDLRoot = IntPtr.Zero
             intSHFolder = SHBrowseForFolder(bi)
-            If intSHFolder Then
+            If intSHFolder <> IntPtr.Zero Then
                 ' 260 characters matches MAX_PATH.
                 strSHPath = Space(260)
                 Call SHGetPathFromIDList(intSHFolder, strSHPath)
+                ' The item list belongs to the caller once the dialog returns.
+                Marshal.FreeCoTaskMem(intSHFolder)
                 ' Trims at the null terminator. If none is found, Left gets -1 and throws, and the
                 ' Catch leaves the result as "".
                 strSHPath = Left(strSHPath, InStr(strSHPath, Chr(0)) - 1)
@@ -184,7 +186,7 @@ Public Class 文件
             ' Only the exact strings "只读" (or "1") and "完全访问" (or "0") map to rights.
             Select Case wjqx
                 Case "只读", "1"
-                    filesystemrights = FileSystemRights.ReadAttributes
+                    filesystemrights = FileSystemRights.Read
                 Case "完全访问", "0"
                     filesystemrights = FileSystemRights.FullControl
             End Select

@@ -272,9 +272,8 @@ Public Class 窗体
             If sfct Then
                 SetWindowLong(ct.Handle, -20, GetWindowLong(ct.Handle, -20) Or &H80000 Or &H20)
             Else
-                ' Writing 0 clears every extended style on the form, not only the layered and
-                ' transparent bits added above.
-                SetWindowLong(ct.Handle, -20, 0)
+                ' Clears only the layered and transparent bits added above.
+                SetWindowLong(ct.Handle, -20, GetWindowLong(ct.Handle, -20) And Not (&H80000 Or &H20))
             End If
         Catch ex As Exception
 
@@ -370,9 +369,12 @@ Public Class 窗体
     End Sub
     Public Shared Sub 设置窗体为磨砂透明效果(ByVal ct As Form)
         OnFormLoad(ct.Handle)
-        OnFormPaint(GetDC(ct.Handle), ct.Handle)
+        Dim hdc As Integer = GetDC(ct.Handle)
+        OnFormPaint(hdc, ct.Handle)
+        ReleaseDC(ct.Handle, hdc)
     End Sub
     Private Declare Function GetDC Lib "USER32" (ByVal hwnd As Integer) As Integer
+    Private Declare Function ReleaseDC Lib "USER32" (ByVal hwnd As Integer, ByVal hdc As Integer) As Integer
 #End Region
 
 

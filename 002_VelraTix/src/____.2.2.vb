@@ -85,8 +85,10 @@ Public Class 图形图像
             GrDraw.DrawImage(操作图像, RcDraw)
             操作容器.DrawImage(操作代码, RcDraw)
             GrDraw.Dispose()
+            操作代码.Dispose()
         End If
         操作容器.Dispose()
+        操作图像.Dispose()
     End Sub
     ''' <summary>
     ''' 图像缩小
@@ -112,8 +114,10 @@ Public Class 图形图像
             GrDraw.DrawImage(操作图像, RcDraw)
             操作容器.DrawImage(操作代码, RcDraw)
             GrDraw.Dispose()
+            操作代码.Dispose()
         End If
         操作容器.Dispose()
+        操作图像.Dispose()
     End Sub
 
     ''' <summary>
@@ -129,13 +133,15 @@ Public Class 图形图像
     ByVal W As Integer, ByVal H As Integer)
         ' The crop is only drawn at the control's top-left corner, and Image stays unchanged.
         ' Nothing is drawn when KiCut returns Nothing.
-        Dim i As New Bitmap(czkj.Image)
-        i = KiCut(i, X, Y, W, H)
+        Dim 副本 As New Bitmap(czkj.Image)
+        Dim i As Bitmap = KiCut(副本, X, Y, W, H)
+        副本.Dispose()
         If Not i Is Nothing Then
             Using g As Graphics = czkj.CreateGraphics()
                 g.Clear(czkj.BackColor)
                 g.DrawImage(i, 0, 0)
             End Using
+            i.Dispose()
         End If
     End Sub
 

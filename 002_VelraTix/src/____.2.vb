@@ -97,7 +97,7 @@ Partial Public Class 可调时钟
     Private Sub Make_秒(ByVal Ang As Single)
         Try
 
-            _秒 = Nothing
+            If _秒 IsNot Nothing Then _秒.Dispose()
             _秒 = New Bitmap(255, 255)
             Using Gf As Graphics = Graphics.FromImage(_秒)
 
@@ -117,7 +117,7 @@ Partial Public Class 可调时钟
     Private Sub Make_分(ByVal Ang As Single)
         Try
 
-            _分 = Nothing
+            If _分 IsNot Nothing Then _分.Dispose()
             _分 = New Bitmap(255, 255)
             Using Gf As Graphics = Graphics.FromImage(_分)
 
@@ -137,7 +137,7 @@ Partial Public Class 可调时钟
     Private Sub Make_时(ByVal Ang As Single)
         Try
 
-            _时 = Nothing
+            If _时 IsNot Nothing Then _时.Dispose()
             _时 = New Bitmap(255, 255)
             Using Gf As Graphics = Graphics.FromImage(_时)
 
@@ -184,8 +184,9 @@ Partial Public Class 可调时钟
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If e.X < 0 Then Return
             If e.Y < 0 Then Return
-            If e.X > 255 Then Return
-            If e.Y > 255 Then Return
+            ' The hand layers are 255 pixels wide, so 254 is the last column and row.
+            If e.X > 254 Then Return
+            If e.Y > 254 Then Return
             Dim B As Boolean = False
 
             '时

@@ -22,6 +22,7 @@ Public Class 右键菜单
             ' class applies the entry to every file type.
             rootkey = rootkey.CreateSubKey("*\shell\" & caidan) '右键菜单的标题
             rootkey.SetValue("", caidan)
+            rootkey.Close()
             rootkey = Registry.ClassesRoot
             ' The path is built again from ClassesRoot because "command" must sit under the entry
             ' key. "cmd.exe /k" keeps the console open after the command runs.
@@ -44,6 +45,7 @@ Public Class 右键菜单
             Dim rootkey As RegistryKey = Registry.ClassesRoot
             rootkey = rootkey.CreateSubKey("Directory\shell\" & caidan) '右键菜单的标题
             rootkey.SetValue("", caidan)
+            rootkey.Close()
             rootkey = Registry.ClassesRoot
             rootkey = rootkey.CreateSubKey("Directory\shell\" & caidan & "\command") '右键菜单的执行命令
             rootkey.SetValue("", "cmd.exe /k " & mingling)
@@ -72,6 +74,7 @@ Public Class 右键菜单
                 reg = reg.CreateSubKey("DesktopBackground\shell\" & caidan) '桌完右键菜单的标题
                 reg.SetValue("", caidan)
 
+                reg.Close()
                 reg = Registry.ClassesRoot
                 reg = reg.CreateSubKey("DesktopBackground\shell\" & caidan & "\command") '桌面右键菜单的执行命令
                 reg.SetValue("", "cmd.exe /k " & mingling)
@@ -106,6 +109,7 @@ Public Class 右键菜单
             Dim mysubkey As RegistryKey = rootkey.OpenSubKey(caidan)
             If IsNothing(mysubkey) Then
             Else
+                mysubkey.Close()
                 rootkey.DeleteSubKeyTree(caidan)
             End If
             rootkey.Close()
@@ -127,6 +131,7 @@ Public Class 右键菜单
             Dim mysubkey As RegistryKey = rootkey.OpenSubKey(caidan)
             If IsNothing(mysubkey) Then
             Else
+                mysubkey.Close()
                 rootkey.DeleteSubKeyTree(caidan)
             End If
             rootkey.Close()
@@ -152,17 +157,20 @@ Public Class 右键菜单
                 Dim mysubobj As RegistryKey = oj.OpenSubKey(caidan)
                 If IsNothing(mysubobj) Then
                 Else
+                    mysubobj.Close()
                     oj.DeleteSubKeyTree(caidan)
                 End If
                 oj.Close()
             Else
                 Dim oj As RegistryKey
                 oj = My.Computer.Registry.ClassesRoot.CreateSubKey("DesktopBackground\Shell")
-                ' Removal on the older branch looks for a subkey named ExtendedSubMenu.
-                Dim mysubobj As RegistryKey = oj.OpenSubKey("ExtendedSubMenu")
+                ' Removal on the older branch deletes the values 在桌面空白处 wrote on the Shell key.
+                Dim mysubobj As Object = oj.GetValue("ExtendedSubMenu")
                 If IsNothing(mysubobj) Then
                 Else
-                    oj.DeleteSubKeyTree("ExtendedSubMenu")
+                    For Each 值名 As String In {"ExtendedSubMenu", "MUIVerb", "SubCommands", ""}
+                        oj.DeleteValue(值名, False)
+                    Next
                 End If
                 oj.Close()
             End If
@@ -182,6 +190,7 @@ Public Class 右键菜单
             ' instead.
             rootkey = rootkey.CreateSubKey("*\shell\复制文件路径") '右键菜单的标题
             rootkey.SetValue("", "复制文件路径")
+            rootkey.Close()
             rootkey = Registry.ClassesRoot
             rootkey = rootkey.CreateSubKey("*\shell\复制文件路径\command") '右键菜单的执行命令
             ' Explorer replaces %1 with the selected path. "echo|set/P=" prints it without a
@@ -203,6 +212,7 @@ Public Class 右键菜单
             Dim rootkey As RegistryKey = Registry.ClassesRoot
             rootkey = rootkey.CreateSubKey("Directory\shell\复制目录路径") '右键菜单的标题
             rootkey.SetValue("", "复制目录路径")
+            rootkey.Close()
             rootkey = Registry.ClassesRoot
             rootkey = rootkey.CreateSubKey("Directory\shell\复制目录路径\command") '右键菜单的执行命令
             rootkey.SetValue("", "cmd.exe /c (echo|set/P=%1)|clip")
@@ -224,6 +234,7 @@ Public Class 右键菜单
             Dim mysubobj As RegistryKey = oj.OpenSubKey("复制文件路径")
             If IsNothing(mysubobj) Then
             Else
+                mysubobj.Close()
                 oj.DeleteSubKeyTree("复制文件路径")
             End If
             oj.Close()
@@ -244,6 +255,7 @@ Public Class 右键菜单
             Dim mysubkey As RegistryKey = rootkey.OpenSubKey("复制目录路径")
             If IsNothing(mysubkey) Then
             Else
+                mysubkey.Close()
                 rootkey.DeleteSubKeyTree("复制目录路径")
             End If
             rootkey.Close()

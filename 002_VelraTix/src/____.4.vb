@@ -23,6 +23,7 @@ Public Class 系统
     ByVal disall As Boolean, ByRef newst As TokPriv1Luid, ByVal len As Integer, ByVal prev As IntPtr,
     ByVal relen As IntPtr) As Boolean
     Friend Declare Function ExitWindowsEx Lib "user32.dll" (ByVal flg As Integer, ByVal rea As Integer) As Boolean
+    Friend Declare Function CloseHandle Lib "kernel32.dll" (ByVal h As IntPtr) As Boolean
     <DllImport("kernel32.dll", EntryPoint:="SetProcessWorkingSetSize")>
     Private Shared Function SetProcessWorkingSetSize(ByVal process As IntPtr, ByVal minSize As Integer, ByVal maxSize As Integer) As Integer
     End Function
@@ -65,6 +66,7 @@ Public Class 系统
         ' Zero length and null pointers mean the previous privilege state is not requested.
         retval = AdjustTokenPrivileges(hToken, False, tkp, 0, IntPtr.Zero, IntPtr.Zero)
         retval = ExitWindowsEx(flg, 0)
+        CloseHandle(hToken)
     End Sub
     Private Shared WithEvents 关机时钟 As New System.Windows.Forms.Timer
     Private Shared WithEvents 注销时钟 As New System.Windows.Forms.Timer
@@ -84,7 +86,12 @@ Public Class 系统
         End Select
         ' EWX_FORCE ends applications without letting them prompt, so unsaved work in other
         ' programs is lost.
-        If intShutTime = &H1E Then DoExitWin(EWX_POWEROFF Or EWX_FORCE)
+        If intShutTime = &H1E Then
+            ' Stops and rewinds the countdown, so a later request counts 30 seconds again.
+            关机时钟.Enabled = False
+            intShutTime = 0
+            DoExitWin(EWX_POWEROFF Or EWX_FORCE)
+        End If
     End Sub
     Private Shared Sub 注销时钟_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles 注销时钟.Tick
         Static intShutTime As Integer
@@ -93,7 +100,11 @@ Public Class 系统
             Case 1, 3, 5
                 播放当声(1)
         End Select
-        If intShutTime = &H1E Then DoExitWin(EWX_LOGOFF Or EWX_FORCE)
+        If intShutTime = &H1E Then
+            注销时钟.Enabled = False
+            intShutTime = 0
+            DoExitWin(EWX_LOGOFF Or EWX_FORCE)
+        End If
     End Sub
     Private Shared Sub 重启时钟_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles 重启时钟.Tick
         Static intShutTime As Integer
@@ -102,7 +113,11 @@ Public Class 系统
             Case 1, 3, 5
                 播放当声(1)
         End Select
-        If intShutTime = &H1E Then DoExitWin(EWX_REBOOT Or EWX_FORCE)
+        If intShutTime = &H1E Then
+            重启时钟.Enabled = False
+            intShutTime = 0
+            DoExitWin(EWX_REBOOT Or EWX_FORCE)
+        End If
     End Sub
     ''' <summary>
     ''' 关机
@@ -534,9 +549,9 @@ Public Class 系统
     ''' <param name="shijian">延时的时间，单位为毫秒（1秒=1000毫秒；在不确定时值时，输入具体数值，确实很不方便）</param>
     Public Shared Sub 延时(shijian As Integer)
         Dim s As DateTime = DateTime.Now
-        ' One millisecond is 10,000 ticks, so 500 gives 5,000,000. The product is Integer, so
-        ' shijian must stay below 214,748 or it overflows.
-        Dim zh As Long = shijian * 10000
+        ' One millisecond is 10,000 ticks, so 500 gives 5,000,000. The product is taken as Long,
+        ' so long delays do not overflow.
+        Dim zh As Long = CLng(shijian) * 10000
         While DateTime.Now.Ticks - s.Ticks < zh
             ' DoEvents lets clicks and timer ticks, including the ones in this class, run during
             ' the wait, while the loop keeps one core busy.
