@@ -1,6 +1,12 @@
 Imports INI = VelraTix.程序
 
 Public Class 定时设置窗口B
+    ''' <summary>
+    ''' config.ini 随程序带的三项设置；配置里还没有这些键时读作它们。
+    ''' </summary>
+    Private Const 定时配置默认 As String = "False|00:00:00|关机|"
+    Private Const 间隔配置默认 As String = "False|1800|关机|"
+    Private Const 睡眠配置默认 As String = "False|1800|睡眠|"
 
     ''' <summary>
     ''' 窗体关闭时释放窗体所占的系统资源
@@ -35,9 +41,9 @@ Public Class 定时设置窗口B
 
         ' Each key holds "enabled|value|task|". A missing key reads as the value config.ini ships
         ' with, so indexes 1 and 2 below always exist.
-        dspz = INI.读INI("设置", "定时配置", "False|00:00:00|关机|", 配置文件路径)
-        jgpz = INI.读INI("设置", "间隔配置", "False|1800|关机|", 配置文件路径)
-        sjpz = INI.读INI("设置", "睡眠配置", "False|1800|睡眠|", 配置文件路径)
+        dspz = INI.读INI("设置", "定时配置", 定时配置默认, 配置文件路径)
+        jgpz = INI.读INI("设置", "间隔配置", 间隔配置默认, 配置文件路径)
+        sjpz = INI.读INI("设置", "睡眠配置", 睡眠配置默认, 配置文件路径)
 
         srz = Split(dspz, "|")
         crz = Split(jgpz, "|")
@@ -108,9 +114,9 @@ Public Class 定时设置窗口B
         Dim rox As Integer
         Dim ret As Integer
         Dim risj As String
-        ecfg = INI.读INI("设置", "定时配置", "False|00:00:00|关机|", 配置文件路径)
-        icfg = INI.读INI("设置", "间隔配置", "False|1800|关机|", 配置文件路径)
-        sspz = INI.读INI("设置", "睡眠配置", "False|1800|睡眠|", 配置文件路径)
+        ecfg = INI.读INI("设置", "定时配置", 定时配置默认, 配置文件路径)
+        icfg = INI.读INI("设置", "间隔配置", 间隔配置默认, 配置文件路径)
+        sspz = INI.读INI("设置", "睡眠配置", 睡眠配置默认, 配置文件路径)
         ' These are the previously saved tasks, used below as fallbacks for empty task boxes.
         BJPW_SZ = Split(ecfg, "|")(2)
         BJPW_TW = Split(icfg, "|")(2)
@@ -235,7 +241,7 @@ Public Class 定时设置窗口B
         ' order breaks it.
         Select Case sender.TabIndex
             Case 0
-                config = INI.读INI("设置", "定时配置", "False|00:00:00|关机|", 配置文件路径)
+                config = INI.读INI("设置", "定时配置", 定时配置默认, 配置文件路径)
                 If 复选框1.Checked Then
                     可调时钟1.Enabled = True
                     任务框1.Text = Split(config, "|")(2)
@@ -246,7 +252,7 @@ Public Class 定时设置窗口B
                     分组1.Enabled = False
                 End If
             Case 1
-                configD = INI.读INI("设置", "间隔配置", "False|1800|关机|", 配置文件路径)
+                configD = INI.读INI("设置", "间隔配置", 间隔配置默认, 配置文件路径)
                 If 复选框2.Checked Then
                     任务框2.Text = Split(configD, "|")(2)
                     分组2.Enabled = True
@@ -255,7 +261,7 @@ Public Class 定时设置窗口B
                     分组2.Enabled = False
                 End If
             Case 2
-                configZ = INI.读INI("设置", "睡眠配置", "False|1800|睡眠|", 配置文件路径)
+                configZ = INI.读INI("设置", "睡眠配置", 睡眠配置默认, 配置文件路径)
                 If 复选框3.Checked Then
                     任务框3.Text = Split(configZ, "|")(2)
                     分组3.Enabled = True
