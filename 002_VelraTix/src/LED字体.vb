@@ -75,19 +75,19 @@ Public Class LED字体
             Dim 单个灯宽 As Integer = LEDWidth + 像素间距 '单个灯宽(包括间隙)
             Dim LED颜色 As Color
             Dim LEDR, LEDG, LEDB As Integer
-            Dim R, G, B As Integer
+            Dim 列偏移, 行偏移 As Integer
             ' With the default sizes, pixel (i, ii) lights the lamp at (i*2, ii*2).
             For i = 0 To 文字层.Width - 1
                 For ii = 0 To 文字层.Height - 1
                     LED颜色 = Color.Transparent
-                    R = i * 4
-                    G = ii * (jBitmap.Width * 4)
+                    列偏移 = i * 4
+                    行偏移 = ii * (jBitmap.Width * 4)
                     Dim NewColor(3) As Byte
                     ' Bytes are stored B, G, R, A; pixels with alpha 0 stay unlit.
-                    NewColor(0) = BP(R + G)
-                    NewColor(1) = BP(R + G + 1)
-                    NewColor(2) = BP(R + G + 2)
-                    NewColor(3) = BP(R + G + 3)
+                    NewColor(0) = BP(列偏移 + 行偏移)
+                    NewColor(1) = BP(列偏移 + 行偏移 + 1)
+                    NewColor(2) = BP(列偏移 + 行偏移 + 2)
+                    NewColor(3) = BP(列偏移 + 行偏移 + 3)
                     If NewColor(3) = 0 Then
                         '什么也不做
                     Else

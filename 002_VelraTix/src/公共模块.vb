@@ -3,7 +3,7 @@
 ''' </summary>
 Module 公共模块
     '定义变量
-    Public ModuleFlagOne As Boolean = False
-    Public ModuleFlagTwo As Boolean = False
-    Public ModuleFlagThree As Boolean = False
+    Public 锁屏已打开 As Boolean = False
+    Public 画矩形已打开 As Boolean = False
+    Public 正在报时 As Boolean = False
 End Module

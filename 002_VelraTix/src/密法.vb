@@ -24,11 +24,11 @@ Public Class 密法
     Public Shared Function 解密(ByVal SourceStr As String, ByVal myKey As String) As String
         Try
             Dim [cStr] As String = AES解密(SourceStr, myKey)
-            Dim top2 As String = ""
+            Dim 明文 As String = ""
             For j As Integer = 2 To [cStr].Length + 1 Step 2
-                top2 = top2 & Mid([cStr], j, 1)
+                明文 = 明文 & Mid([cStr], j, 1)
             Next
-            Return top2
+            Return 明文
         Catch ex As Exception
             Return ""
         End Try

@@ -33,8 +33,8 @@ Public Class 屏幕
     End Sub
 
     Private Shared htmimes As New Hashtable()
-    Private Shared i7 As Integer = Screen.PrimaryScreen.Bounds.Width
-    Private Shared j7 As Integer = Screen.PrimaryScreen.Bounds.Height
+    Private Shared 原屏幕宽 As Integer = Screen.PrimaryScreen.Bounds.Width
+    Private Shared 原屏幕高 As Integer = Screen.PrimaryScreen.Bounds.Height
     Public Shared Sub 保存图片(ByVal tupian As Drawing.Bitmap, ByVal width As Int32, ByVal height As Int32, ByVal qingxidu As Int32, ByVal baocunmulu As String, ByVal FileName As String, ByVal mFileExtName As String)
         If IO.Directory.Exists(baocunmulu) = True Then
         Else
@@ -140,8 +140,8 @@ Public Class 屏幕
         Dim DevM As New DEVMODE
         DevM.dmSize = Marshal.SizeOf(GetType(DEVMODE))
         Dim result As Boolean = EnumDisplaySettings(Nothing, 0, DevM)
-        DevM.dmPelsWidth = i7
-        DevM.dmPelsHeight = j7
+        DevM.dmPelsWidth = 原屏幕宽
+        DevM.dmPelsHeight = 原屏幕高
         DevM.dmDisplayFrequency = 60
         DevM.dmBitsPerPel = 32
         Dim result1 As Long = ChangeDisplaySettings(DevM, 0)
@@ -167,18 +167,18 @@ Public Class 屏幕
     Private WithEvents Label5 As System.Windows.Forms.Label
     Private WithEvents Timer1 As System.Windows.Forms.Timer
     Private WithEvents 密码框1 As 密码框
-    Private l8, t8, r8, b8 As Integer
+    Private 面板左, 面板顶, 面板右, 面板底 As Integer
     Private Shared ts As String
     Private Shared mm As String
     Private Shared ckjb As Int32
     Public Shared Sub 锁屏(ByVal tishi As String, ByVal mima As String, ByVal hand As Int32)
-        If 公共模块.ModuleFlagOne = True Then Exit Sub
-        公共模块.ModuleFlagOne = True
+        If 公共模块.锁屏已打开 = True Then Exit Sub
+        公共模块.锁屏已打开 = True
         ts = tishi
         mm = mima
         ckjb = hand
-        Dim mxt4 As New 屏幕
-        mxt4.创建锁屏窗口()
+        Dim 新屏幕 As New 屏幕
+        新屏幕.创建锁屏窗口()
     End Sub
     Private Sub 创建锁屏窗口()
         密码框1 = New 密码框
@@ -398,16 +398,16 @@ Public Class 屏幕
         Me.Form2.PerformLayout()
 
         Label2.Text = ts
-        l8 = Form2.Width \ 2 - Panel1.Width \ 2
-        t8 = Form2.Height \ 2 - Panel1.Height \ 2
-        r8 = l8 + Panel1.Width
-        b8 = t8 + Panel1.Height
-        Panel1.Location = New Point(l8, t8)
+        面板左 = Form2.Width \ 2 - Panel1.Width \ 2
+        面板顶 = Form2.Height \ 2 - Panel1.Height \ 2
+        面板右 = 面板左 + Panel1.Width
+        面板底 = 面板顶 + Panel1.Height
+        Panel1.Location = New Point(面板左, 面板顶)
         Panel2.Location = New Point(100, Form2.Height - 250)
-        Label2.Location = New Point(Form2.Width \ 2 - Label2.Width \ 2, t8 - 200)
-        密码框1.父控件上边距 = CStr(t8 - 25)
-        密码框1.父控件左边距 = CStr(l8 - 4)
-        鼠标.活动区域(l8, t8, r8, b8)
+        Label2.Location = New Point(Form2.Width \ 2 - Label2.Width \ 2, 面板顶 - 200)
+        密码框1.父控件上边距 = CStr(面板顶 - 25)
+        密码框1.父控件左边距 = CStr(面板左 - 4)
+        鼠标.活动区域(面板左, 面板顶, 面板右, 面板底)
         限制.禁用键盘特殊键()
         限制.禁用任务管理器()
         Dim aa As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "CoolSwitch", Nothing)
@@ -441,7 +441,7 @@ Public Class 屏幕
         Form2.Show()
     End Sub
     Private Sub Form2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Form2.FormClosed
-        公共模块.ModuleFlagOne = False
+        公共模块.锁屏已打开 = False
         Dim aa As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop", "CoolSwitch", Nothing)
         If aa <> 0 Then
             Try
@@ -479,7 +479,7 @@ Public Class 屏幕
         GC.Collect()
     End Sub
     Private Sub Form2_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Form2.MouseMove
-        鼠标.活动区域(l8, t8, r8, b8)
+        鼠标.活动区域(面板左, 面板顶, 面板右, 面板底)
     End Sub
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Form2.Load
         '限制任务管理器
@@ -589,7 +589,7 @@ Public Class 屏幕
     Dim m_y As Int16
     Dim F_x As Int16
     Dim F_y As Int16
-    Dim x9, y9, w9, h9 As Int32
+    Dim 矩形左, 矩形顶, 矩形宽, 矩形高 As Int32
     Private Shared jxsx As String = "5432"
     Private Shared 屏幕中间提示 As String
     Private Shared 跟随鼠标提示 As String
@@ -613,8 +613,8 @@ Public Class 屏幕
     End Sub
 
     Public Shared Sub 画矩形(ByVal pmzjts As String, ByVal gssbts As String, ByVal ziti As String, ByVal daxiao As Int32, ByVal yanse As System.Drawing.Color, ByVal X_kongjian As System.Windows.Forms.Control, ByVal Y_kongjian As System.Windows.Forms.Control, ByVal W_kongjian As System.Windows.Forms.Control, ByVal H_kongjian As System.Windows.Forms.Control)
-        If 公共模块.ModuleFlagTwo = True Then Exit Sub
-        公共模块.ModuleFlagTwo = True
+        If 公共模块.画矩形已打开 = True Then Exit Sub
+        公共模块.画矩形已打开 = True
         屏幕中间提示 = pmzjts
         跟随鼠标提示 = gssbts
         字体 = ziti
@@ -624,8 +624,8 @@ Public Class 屏幕
         接收控件_顶 = Y_kongjian
         接收控件_宽 = W_kongjian
         接收控件_高 = H_kongjian
-        Dim mxt4 As New 屏幕
-        mxt4.创建画矩形窗口()
+        Dim 新屏幕 As New 屏幕
+        新屏幕.创建画矩形窗口()
     End Sub
     Private Sub 创建画矩形窗口()
         遮掩屏幕.Controls.Add(Me.Label20)
@@ -681,7 +681,7 @@ Public Class 屏幕
         Me.遮掩屏幕.Show()
     End Sub
     Private Sub 遮掩屏幕_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles 遮掩屏幕.FormClosed
-        公共模块.ModuleFlagTwo = False
+        公共模块.画矩形已打开 = False
         Call 系统.清理内存()
         遮掩屏幕.Dispose()
         GC.Collect()
@@ -785,29 +785,29 @@ Public Class 屏幕
     Private Sub 鼠标抬起(ByVal Sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label10.MouseUp, PictureBox10.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Timer10.Enabled = False
-            jxsx = x9 & "," & y9 & "," & w9 & "," & h9 & ","
+            jxsx = 矩形左 & "," & 矩形顶 & "," & 矩形宽 & "," & 矩形高 & ","
             Try
-                If Not 接收控件_左 Is Nothing Then 接收控件_左.Text = x9
-                If Not 接收控件_顶 Is Nothing Then 接收控件_顶.Text = y9
-                If Not 接收控件_宽 Is Nothing Then 接收控件_宽.Text = w9
-                If Not 接收控件_高 Is Nothing Then 接收控件_高.Text = h9
+                If Not 接收控件_左 Is Nothing Then 接收控件_左.Text = 矩形左
+                If Not 接收控件_顶 Is Nothing Then 接收控件_顶.Text = 矩形顶
+                If Not 接收控件_宽 Is Nothing Then 接收控件_宽.Text = 矩形宽
+                If Not 接收控件_高 Is Nothing Then 接收控件_高.Text = 矩形高
             Catch ex As Exception
             End Try
             遮掩屏幕.Close()
         End If
     End Sub
     Private Sub ShowText()
-        x9 = m_x
-        y9 = m_y
+        矩形左 = m_x
+        矩形顶 = m_y
         If F_x - m_x + 1 = 1 Then
-            w9 = 0
+            矩形宽 = 0
         Else
-            w9 = F_x - m_x + 1
+            矩形宽 = F_x - m_x + 1
         End If
         If F_y - m_y + 1 = 1 Then
-            h9 = 0
+            矩形高 = 0
         Else
-            h9 = F_y - m_y + 1
+            矩形高 = F_y - m_y + 1
         End If
     End Sub
 #End Region

@@ -83,8 +83,7 @@ Public Class 文件
             If Directory.Exists(subfileFolder) Then
                 fileCount += 文件数量(subfileFolder)
             Else
-                ' Only the increment's side effect matters, and each non-folder entry adds one.
-                Math.Min(Threading.Interlocked.Increment(fileCount), fileCount - 1)
+                fileCount += 1
             End If
         Next
         Return fileCount

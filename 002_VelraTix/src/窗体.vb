@@ -157,11 +157,11 @@ Public Class 窗体
     Public Shared Function 活动窗口标题() As String ' 获得活动窗口标题
         Dim activeWinTitle As String = ""
         Try
-            Dim tmp As Integer = GetForegroundWindow()
+            Dim 活动窗口 As Integer = GetForegroundWindow()
             ' One extra slot is for the terminating null that GetWindowText writes; it is cut off
             ' again below, and an empty title returns "".
-            Dim barText As String = Space(GetWindowTextLength(tmp) + 1)
-            Call GetWindowText(tmp, barText, barText.Length)
+            Dim barText As String = Space(GetWindowTextLength(活动窗口) + 1)
+            Call GetWindowText(活动窗口, barText, barText.Length)
             If barText.Length - 1 > 0 Then
                 activeWinTitle = Left(barText, barText.Length - 1)
             End If
@@ -173,9 +173,9 @@ Public Class 窗体
     Public Shared Function 活动窗口类名() As String ' 获得活动窗口类名
         Dim activeWinClass As String = ""
         Try
-            Dim tmp2 As Integer = GetForegroundWindow()
+            Dim 活动窗口 As Integer = GetForegroundWindow()
             Dim className As String = Space(100)
-            Call GetClassName(tmp2, className, 100)
+            Call GetClassName(活动窗口, className, 100)
             ' RTrim removes the space padding and the last character removed is the null
             ' terminator.
             If Len(RTrim(className)) - 1 > 0 Then
@@ -294,8 +294,7 @@ Public Class 窗体
 #Region "文本框 -> 添水印"
     Public Shared Sub 设置水印文本(ByVal wbk As TextBox, ByVal ts As String)
         Try
-            Dim xt As New 系统
-            Dim xtbb As Integer = Split(xt.版本(), ".")(0)
+            Dim xtbb As Integer = Split(系统.版本(), ".")(0)
             ' Sent only when the major part of 系统.版本 is 6 or more; wParam 0 hides the cue while
             ' the box has focus, and a parse failure is ignored.
             If xtbb >= 6 Then SendMessage(wbk.Handle, &H1501, 0, ts)
@@ -304,8 +303,7 @@ Public Class 窗体
     End Sub
     Public Shared Sub 清除水印文本(ByVal wbk As TextBox)
         Try
-            Dim xt As New 系统
-            Dim xtbb As Integer = Split(xt.版本(), ".")(0)
+            Dim xtbb As Integer = Split(系统.版本(), ".")(0)
             If xtbb >= 6 Then SendMessage(wbk.Handle, &H1501, 0, String.Empty)
         Catch
         End Try
@@ -316,7 +314,7 @@ Public Class 窗体
         Public m_Left As Integer
         Public m_Right As Integer
         Public m_Top As Integer
-        Public m_Button As Integer
+        Public m_Bottom As Integer
     End Structure
 
     Private Declare Function DwmIsCompositionEnabled Lib "dwmapi.dll" (ByRef enabledptr As Integer) As Integer
@@ -342,7 +340,7 @@ Public Class 窗体
         Dim frameMargins As MARGINS
         '再将阴影为－1的整个窗体扩展到窗口客户区。 Extend the frame across the whole form.
         frameMargins.m_Left = -1
-        frameMargins.m_Button = -1
+        frameMargins.m_Bottom = -1
         frameMargins.m_Right = -1
         frameMargins.m_Top = -1
         'DWM是否可用

@@ -278,8 +278,8 @@ Public Class 系统
     Public Shared Sub 语音报时()
         ' The flag blocks a second announcement while one is playing. PlayTime clears it at both
         ' of its exits.
-        If ModuleFlagThree = False Then
-            ModuleFlagThree = True
+        If 正在报时 = False Then
+            正在报时 = True
             Try
                 Dim playThread As New System.Threading.Thread(AddressOf PlayTime)
                 playThread.Start()
@@ -293,7 +293,6 @@ Public Class 系统
         ' This runs on a worker thread and sleeps between clips. Background play returns
         ' immediately and a new Play replaces the sound still playing, so the pauses give each
         ' clip time.
-        Dim bckdk As Boolean = False
         My.Computer.Audio.Play(GetEmbeddedResource(exnYuFjoV(8542)), AudioPlayMode.Background)
         System.Threading.Thread.Sleep(2000)
         My.Computer.Audio.Play(GetEmbeddedResource(exnYuFjoV(8572)), AudioPlayMode.Background)
@@ -337,7 +336,7 @@ Public Class 系统
         Dim r2 As Integer = DateTime.Now.Minute
         ' On the hour the announcement ends after the hour clip, without the closing clip.
         If r2 = 0 Then
-            ModuleFlagThree = False
+            正在报时 = False
             Exit Sub
         ElseIf r2 > 0 AndAlso r2 < 10 Then
             My.Computer.Audio.Play(GetEmbeddedResource(exnYuFjoV(8826)), AudioPlayMode.Background)
@@ -366,7 +365,7 @@ Public Class 系统
             System.Threading.Thread.Sleep(800)
         End If
         My.Computer.Audio.Play(GetEmbeddedResource(exnYuFjoV(9018)), AudioPlayMode.Background)
-        ModuleFlagThree = False
+        正在报时 = False
     End Sub
     ''' <summary>
     ''' The name must match the manifest resource name exactly, including its namespace prefix. An
