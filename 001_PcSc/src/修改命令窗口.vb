@@ -72,7 +72,7 @@ Public Class 修改命令窗口
     End Sub
 
     ''限制文本框只能输入英文，
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles 新命令文本框.KeyPress
+    Private Sub 新命令文本框_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles 新命令文本框.KeyPress
         KeyAscii = Asc(e.KeyChar)
         ' Allows only A–Z (65–90), a–z (97–122) and backspace (8); every other typed key is
         ' dropped.

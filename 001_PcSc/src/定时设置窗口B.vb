@@ -51,9 +51,9 @@ Public Class 定时设置窗口B
         BJPW_SZ = srz(0)
         BJPW_TW = crz(0)
 
-        复选框1.Checked = If(BJPW_SZ.ToLower.Trim = "true", 1, 0)
-        复选框2.Checked = If(BJPW_TW.ToLower.Trim = "true", 1, 0)
-        复选框3.Checked = If(BJPW_PW.ToLower.Trim = "true", 1, 0)
+        复选框1.Checked = (BJPW_SZ.ToLower.Trim = "true")
+        复选框2.Checked = (BJPW_TW.ToLower.Trim = "true")
+        复选框3.Checked = (BJPW_PW.ToLower.Trim = "true")
 
         时间文本框.Value = Now.ToString("yyyy-MM-dd") & " " & Split(dspz, "|")(1)
         任务框1.Text = Split(dspz, "|")(2)
@@ -65,9 +65,9 @@ Public Class 定时设置窗口B
         延时秒文本框A.Value = Split(sjpz, "|")(1) Mod 60
         任务框3.Text = Split(sjpz, "|")(2)
 
-        分组1.Enabled = If(复选框1.Checked, 1, 0)
-        分组2.Enabled = If(复选框2.Checked, 1, 0)
-        分组3.Enabled = If(复选框3.Checked, 1, 0)
+        分组1.Enabled = 复选框1.Checked
+        分组2.Enabled = 复选框2.Checked
+        分组3.Enabled = 复选框3.Checked
 
         ' An unchecked section shows an empty task; on OK the empty box is refilled from the saved
         ' task, so the stored task is kept.
@@ -193,22 +193,17 @@ Public Class 定时设置窗口B
     ''' </summary>
     ''' <remarks>此方法调用不会更新系统剩余时间(系统变量),只返回配置中的间隔时间(秒)</remarks>
     Public Function 间隔剩余时间() As Integer
-        Dim sheng_yu_shi_jian As Integer
-        sheng_yu_shi_jian = Split(INI.读INI("设置", "间隔配置", "", 配置文件路径), "|")(1)
-        间隔剩余时间 = sheng_yu_shi_jian
+        间隔剩余时间 = Split(INI.读INI("设置", "间隔配置", "", 配置文件路径), "|")(1)
     End Function
     Private Sub 取消按钮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取消按钮.Click
         Me.Close()
-    End Sub
-
-    Private Sub 可调时钟1_时间调整(ByVal Dt As Date)
     End Sub
 
     Private Sub 框架1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles 框架1.Enter
 
     End Sub
 
-    Private Sub Panel1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles 分组4.Paint
+    Private Sub 分组4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles 分组4.Paint
 
     End Sub
 
@@ -225,7 +220,7 @@ Public Class 定时设置窗口B
         sftz = False
     End Sub
 
-    Private Sub 可调时钟1_时间调整_1(ByVal Dt As Date) Handles 可调时钟1.时间调整
+    Private Sub 可调时钟1_时间调整(ByVal Dt As Date) Handles 可调时钟1.时间调整
         时间文本框.Value = Dt
     End Sub
 

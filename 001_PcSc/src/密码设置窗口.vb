@@ -26,7 +26,7 @@ Public Class 密码设置窗口
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 确定按钮.Click
+    Private Sub 确定按钮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 确定按钮.Click
         ' Checks run in order: current name, current password, then new values. Each failure
         ' clears and focuses only the box at fault.
         If 原用户名框.Text <> 原名称 Then

@@ -4,7 +4,7 @@ Imports VelraTix
 Public Class 文件监视窗口
 
 #Region "窗体事件"
-	Private Sub 文件监控窗口_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub 文件监视窗口_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		加载磁盘()
 		复选框1.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.沉鱼落雁, "False", 配置文件路径))
 		复选框2.Checked = CBool(程序.读INI(致氢.交流辩论, 致氢.松赞干布, "False", 配置文件路径))
@@ -36,18 +36,18 @@ Public Class 文件监视窗口
 		'加载自定义鼠标样式
 		If File.Exists(Application.StartupPath & 致氢.对床夜雨) = True Then
 			Dim strPathe As String
-			Dim Handle As IntPtr
+			Dim 光标句柄 As IntPtr
 
 			strPathe = Application.StartupPath & 致氢.对床夜雨
 			' Both cursors wrap the same handle.
-			Handle = LoadCursorFromFile(strPathe)
+			光标句柄 = LoadCursorFromFile(strPathe)
 
-			Me.Cursor = New System.Windows.Forms.Cursor(Handle)
-			框架1.Cursor = New System.Windows.Forms.Cursor(Handle)
+			Me.Cursor = New System.Windows.Forms.Cursor(光标句柄)
+			框架1.Cursor = New System.Windows.Forms.Cursor(光标句柄)
 		End If
 	End Sub
 
-	Private Sub 文件监控窗口_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+	Private Sub 文件监视窗口_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		'销毁窗体所占用的内存资源
 		Me.Dispose()
 	End Sub

@@ -48,33 +48,28 @@ Public Class 添加磁盘窗口
             End If
         Next
         If File.Exists(Application.StartupPath & "\open.cur") Then
-            Dim aa As IntPtr = LoadCursorFromFile(Application.StartupPath & "\open.cur")
-            Me.Cursor = New Cursor(aa)
+            Dim 光标句柄 As IntPtr = LoadCursorFromFile(Application.StartupPath & "\open.cur")
+            Me.Cursor = New Cursor(光标句柄)
         End If
     End Sub
     Private Sub 确定按钮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 确定按钮.Click
         Dim text As String = ""
-        Dim mmm As String = ""
-        Dim cheng As Boolean = False
-        Dim chengcheng As Integer
-        Dim cst As Integer = 0
-        Dim textstima As Integer = 0
-        For i As Integer = cst To Me.磁盘列表.CheckedItems.Count - 1
-            Dim cee As Integer = Me.磁盘列表.CheckedItems(i).Index
+        Dim 磁盘记录 As String = ""
+        Dim 磁盘位 As Integer
+        Dim 隐藏掩码 As Integer = 0
+        For i As Integer = 0 To Me.磁盘列表.CheckedItems.Count - 1
             text = Me.磁盘列表.CheckedItems(i).Text
             ' Each checked disk adds 2^(letter - A), the bit 隐藏磁盘 uses for that drive letter;
             ' checked D:\ and F:\ give 8 + 32 = 40.
-            chengcheng = 计算次方(Asc(text) - Asc("A"))
-            mmm = mmm & text & chengcheng & "|"
-            textstima += chengcheng
-            If cee >= 0 Then
-            End If
+            磁盘位 = 计算次方(Asc(text) - Asc("A"))
+            磁盘记录 = 磁盘记录 & text & 磁盘位 & "|"
+            隐藏掩码 += 磁盘位
         Next
         ' text holds the last checked name, so it is empty only when nothing is checked; then the
         ' setting is cleared and all disks are shown.
         If text <> "" Then
-            VelraTix.程序.写INI("设置", "磁盘", mmm, 配置文件路径)
-            VelraTix.限制.隐藏磁盘(textstima)
+            VelraTix.程序.写INI("设置", "磁盘", 磁盘记录, 配置文件路径)
+            VelraTix.限制.隐藏磁盘(隐藏掩码)
         Else
             VelraTix.程序.写INI("设置", "磁盘", "", 配置文件路径)
             VelraTix.限制.显示磁盘()

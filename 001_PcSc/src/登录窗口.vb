@@ -15,7 +15,7 @@ Public Class 登录窗口
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 登录按钮.Click
+    Private Sub 登录按钮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 登录按钮.Click
         登录系统()
     End Sub
     Private 密码无效 As Integer

@@ -47,8 +47,8 @@ Public Class 监控设置窗口
             Dim filename As String = Application.StartupPath & "\302.cur"
             ' The form and 框架1 share one cursor handle.
             Dim curwait As System.IntPtr = LoadCursorFromFile(filename)
-            Me.Cursor = New System.Windows.Forms.Cursor(CType(curwait, System.IntPtr))
-            Me.框架1.Cursor = New System.Windows.Forms.Cursor(CType(curwait, System.IntPtr))
+            Me.Cursor = New System.Windows.Forms.Cursor(curwait)
+            Me.框架1.Cursor = New System.Windows.Forms.Cursor(curwait)
         End If
 
     End Sub
@@ -56,8 +56,8 @@ Public Class 监控设置窗口
     Private Sub 按钮_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 取消按钮.Click, 确定按钮.Click, 删除按钮.Click, 添加按钮.Click
         ' Buttons are told apart by TabIndex: 0 saves, 1 cancels, 2 adds and 3 deletes, so
         ' changing a TabIndex in the designer changes what that button does.
-        Dim eve As Object = sender.TabIndex
-        If eve = 0 Then
+        Dim 序号 As Object = sender.TabIndex
+        If 序号 = 0 Then
             程序.写INI("set", "h1", CStr(复选框1.Checked), 配置文件路径)
             程序.写INI("set", "h2", CStr(复选框2.Checked), 配置文件路径)
 
@@ -89,12 +89,12 @@ Public Class 监控设置窗口
             End If
             程序辅助类.监控明细()
             Me.Close()
-        ElseIf eve = 1 Then
+        ElseIf 序号 = 1 Then
             Me.Close()
-        ElseIf eve = 2 Then
+        ElseIf 序号 = 2 Then
             程序辅助类.移动窗口位置()
             添加禁止窗口.ShowDialog()
-        ElseIf eve = 3 Then
+        ElseIf 序号 = 3 Then
             列表框.Items.Remove(列表框.SelectedItem)
         End If
     End Sub

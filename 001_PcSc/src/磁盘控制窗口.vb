@@ -19,9 +19,9 @@ Public Class 磁盘控制窗口
         加载设置()
 
         If IO.File.Exists(Application.StartupPath & "\Data\cur.cur") Then
-            Dim B As IntPtr
-            B = LoadCursorFromFile(Application.StartupPath & "\Data\cur.cur")
-            Me.Cursor = New Cursor(B)
+            Dim 光标句柄 As IntPtr
+            光标句柄 = LoadCursorFromFile(Application.StartupPath & "\Data\cur.cur")
+            Me.Cursor = New Cursor(光标句柄)
         End If
     End Sub
 

@@ -83,11 +83,11 @@ Public Class 程序监控窗口
                 If TextBox1.Text = "" Then
                     程序辅助类.弹出消息("添加程序的名称不能为空")
                 Else
-                    Dim Xianshi As String
-                    Xianshi = Strings.Right(TextBox1.Text, 4)
+                    Dim 后缀 As String
+                    后缀 = Strings.Right(TextBox1.Text, 4)
                     ' ".exe" passes in any letter case; text shorter than four characters is
                     ' compared whole, and duplicates are not checked.
-                    If Xianshi.ToLower = ".exe" Then
+                    If 后缀.ToLower = ".exe" Then
                         列表框.Items.Add(TextBox1.Text)
                         程序辅助类.弹出消息("添加程序成功")
                     Else

@@ -41,7 +41,7 @@ Partial Class 路径过滤窗口
         Me.框架1.Controls.Add(Me.复选框2)
         Me.框架1.Controls.Add(Me.复选框1)
         Me.框架1.Location = New System.Drawing.Point(7, 4)
-        Me.框架1.Name = "f"
+        Me.框架1.Name = "框架1"
         Me.框架1.Size = New System.Drawing.Size(236, 323)
         Me.框架1.TabIndex = 0
         Me.框架1.TabStop = False
@@ -52,7 +52,7 @@ Partial Class 路径过滤窗口
         Me.Panel1.Controls.Add(Me.添加按钮)
         Me.Panel1.Controls.Add(Me.列表框)
         Me.Panel1.Location = New System.Drawing.Point(6, 61)
-        Me.Panel1.Name = "q"
+        Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(224, 259)
         Me.Panel1.TabIndex = 2
         '
@@ -62,7 +62,7 @@ Partial Class 路径过滤窗口
         Me.删除按钮.Enabled = False
         Me.删除按钮.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.删除按钮.Location = New System.Drawing.Point(136, 223)
-        Me.删除按钮.Name = "b3"
+        Me.删除按钮.Name = "删除按钮"
         Me.删除按钮.Size = New System.Drawing.Size(84, 28)
         Me.删除按钮.TabIndex = 3
         Me.删除按钮.Text = "删除"
@@ -73,7 +73,7 @@ Partial Class 路径过滤窗口
         Me.添加按钮.Cursor = System.Windows.Forms.Cursors.Hand
         Me.添加按钮.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.添加按钮.Location = New System.Drawing.Point(4, 223)
-        Me.添加按钮.Name = "g2"
+        Me.添加按钮.Name = "添加按钮"
         Me.添加按钮.Size = New System.Drawing.Size(84, 28)
         Me.添加按钮.TabIndex = 2
         Me.添加按钮.Text = "添加"
@@ -86,7 +86,7 @@ Partial Class 路径过滤窗口
         Me.列表框.HorizontalScrollbar = True
         Me.列表框.ItemHeight = 17
         Me.列表框.Location = New System.Drawing.Point(4, 5)
-        Me.列表框.Name = "b2"
+        Me.列表框.Name = "列表框"
         Me.列表框.SelectionMode = System.Windows.Forms.SelectionMode.MultiExtended
         Me.列表框.Size = New System.Drawing.Size(216, 208)
         Me.列表框.TabIndex = 0
@@ -97,7 +97,7 @@ Partial Class 路径过滤窗口
         Me.复选框2.Cursor = System.Windows.Forms.Cursors.Hand
         Me.复选框2.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.复选框2.Location = New System.Drawing.Point(12, 38)
-        Me.复选框2.Name = "d9"
+        Me.复选框2.Name = "复选框2"
         Me.复选框2.Size = New System.Drawing.Size(207, 21)
         Me.复选框2.TabIndex = 1
         Me.复选框2.Text = "只接收白名单中（程序/路径）"
@@ -109,7 +109,7 @@ Partial Class 路径过滤窗口
         Me.复选框1.Cursor = System.Windows.Forms.Cursors.Hand
         Me.复选框1.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.复选框1.Location = New System.Drawing.Point(12, 16)
-        Me.复选框1.Name = "d1"
+        Me.复选框1.Name = "复选框1"
         Me.复选框1.Size = New System.Drawing.Size(207, 21)
         Me.复选框1.TabIndex = 0
         Me.复选框1.Text = "禁止接收黑名单中（程序/路径）"
@@ -121,7 +121,7 @@ Partial Class 路径过滤窗口
         Me.取消按钮.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.取消按钮.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.取消按钮.Location = New System.Drawing.Point(250, 53)
-        Me.取消按钮.Name = "r8d"
+        Me.取消按钮.Name = "取消按钮"
         Me.取消按钮.Size = New System.Drawing.Size(70, 30)
         Me.取消按钮.TabIndex = 1
         Me.取消按钮.Text = "取消"
@@ -132,7 +132,7 @@ Partial Class 路径过滤窗口
         Me.确定按钮.Cursor = System.Windows.Forms.Cursors.Hand
         Me.确定按钮.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.确定按钮.Location = New System.Drawing.Point(250, 12)
-        Me.确定按钮.Name = "v0"
+        Me.确定按钮.Name = "确定按钮"
         Me.确定按钮.Size = New System.Drawing.Size(70, 30)
         Me.确定按钮.TabIndex = 0
         Me.确定按钮.Text = "确定"
@@ -151,7 +151,7 @@ Partial Class 路径过滤窗口
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "i"
+        Me.Name = "路径过滤窗口"
         Me.ShowIcon = False
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

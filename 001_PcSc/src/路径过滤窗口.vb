@@ -77,9 +77,9 @@ Public Class 路径过滤窗口
                         ' Output mode empties the file first, so an empty list leaves an empty
                         ' file.
                         FileOpen(1, Application.StartupPath & "\白名单设置.安全接收", OpenMode.Output) '打开文件
-                        Dim aaabbbcccsw As Integer
-                        For aaabbbcccsw = 0 To 列表框.Items.Count - 1 '循环读取列表
-                            x = 列表框.Items(aaabbbcccsw)
+                        Dim i As Integer
+                        For i = 0 To 列表框.Items.Count - 1 '循环读取列表
+                            x = 列表框.Items(i)
                             Print(1, x & vbCrLf)  '写入文件
                         Next
                         FileClose(1)
