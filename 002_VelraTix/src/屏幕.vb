@@ -381,7 +381,7 @@ Public Class 屏幕
         Me.Form2.Controls.Add(Me.Label2)
         Me.Form2.Controls.Add(Me.Panel1)
         Me.Form2.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.Form2.Name = "Form1"
+        Me.Form2.Name = "Form2"
         Me.Form2.Text = "锁屏"
         Me.Form2.Width = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width
         Me.Form2.Height = System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height
@@ -649,7 +649,7 @@ Public Class 屏幕
         Me.Label10.Font = New System.Drawing.Font(字体, CType(大小, Single), System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.Label10.ForeColor = 颜色
         Me.Label10.Location = New System.Drawing.Point(54, 109)
-        Me.Label10.Name = "Label1"
+        Me.Label10.Name = "Label10"
         Me.Label10.TabIndex = 1
         Me.Label10.Text = 屏幕中间提示
         '
@@ -660,7 +660,7 @@ Public Class 屏幕
         Me.Label20.Font = New System.Drawing.Font(字体, 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.Label20.ForeColor = 颜色
         Me.Label20.Location = New System.Drawing.Point(95, 190)
-        Me.Label20.Name = "Label2"
+        Me.Label20.Name = "Label20"
         Me.Label20.TabIndex = 2
         Me.Label20.Text = "Label2     " & 跟随鼠标提示
         Me.Label20.Visible = False
@@ -675,7 +675,7 @@ Public Class 屏幕
         Me.遮掩屏幕.Controls.Add(Me.Label10)
         Me.遮掩屏幕.Controls.Add(Me.PictureBox10)
         Me.遮掩屏幕.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
-        Me.遮掩屏幕.Name = "Form1"
+        Me.遮掩屏幕.Name = "遮掩屏幕"
         Me.遮掩屏幕.Text = "5432"
         Me.遮掩屏幕.TopMost = True
         Me.遮掩屏幕.Show()
